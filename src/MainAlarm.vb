@@ -5,7 +5,6 @@ Imports Microsoft.VisualBasic
 Partial Public Class ФормА
     Inherits System.Windows.Forms.Form
 
-    Private Const WM_BHCMD As Integer = &H4C8
 
     Private Sub ФормА_FormClosing(ByVal sender As Object, _
                             ByVal e As System.Windows.Forms.FormClosingEventArgs) _

@@ -150,7 +150,7 @@ Partial Public Class Настр
         I = 0
         ' FindWindow needs the exact caption, including the list name from ListName_TB. If the
         ' tuner has a different list open, it returns 0 and the else branch runs.
-        H = FindWindow(vbNullString, "Настройки - FM радио (" & ListName_TB.Text & ")")
+        H = ФормА.FindWindow(vbNullString, "Настройки - FM радио (" & ListName_TB.Text & ")")
         HWND_lbl.Text = H.ToString
         If H > 0 Then     'Окно настроек Behold найдено.
             Tablo1.Text = "Окно настроек Behold" & vbCrLf & _

@@ -604,7 +604,7 @@ Module ТС
                               ПодПротокол.ToString)
                 End If
             Next
-            If Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed Then
+            If Настр.Табло_Em.ForeColor = Color.OrangeRed Then
                 Настр.Табло_Em.Text = "Сохранено УСПЕШНО!"
                 Настр.Табло_Em.ForeColor = Color.LimeGreen
             End If

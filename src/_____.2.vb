@@ -40,7 +40,6 @@ Partial Public Class Настр
 
 #Region "Поиск окна BeholdTV"
 
-    Declare Auto Function FindWindow Lib "user32.dll" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
 
     ''' <summary>
     ''' Runs once when the form is built; if no window with both this class and title exists then,

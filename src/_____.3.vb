@@ -204,6 +204,6 @@ Partial Public Class Настр
         End If
         Шлюз_тчк_CheckedChanged(sender, e)
 
-        Focuss.Text = "    " : FnFocuss.Text = "    " : FocussOut()
+        Focuss.Text = "    " : FnFocuss.Text = "    " : Focus_Out()
     End Sub
 End Class

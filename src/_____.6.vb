@@ -860,7 +860,7 @@ Public Class Отчёт
     Private Sub PodkrasitStroki()
         Try
             With Tabl_Ot4et
-                For str = 0 To .Rows.Count - 1
+                For str As Integer = 0 To .Rows.Count - 1
                     If .Item("Событие", str).Value.ToString.Contains("НАЧАЛИ контроль") Then
                         For i = 0 To .ColumnCount - 1
                             .Item(i, str).Style.BackColor = Color.Green
@@ -1098,7 +1098,7 @@ Public Class Отчёт
 
         If СкрытьНеконкретные_ЛКн.Text = "" Then
             With Tabl_Ot4et
-                For str = 0 To .Rows.Count - 1
+                For str As Integer = 0 To .Rows.Count - 1
                     ' One-time rows are found by their SandyBrown back colour, so PodkrasitStroki
                     ' must have run since the last reload.
                     If .Item("Событие", str).Style.BackColor = Color.SandyBrown Then .Rows(str).Visible = True
@@ -1107,7 +1107,7 @@ Public Class Отчёт
             СкрытьНеконкретные_ЛКн.Text = "•"
         Else
             With Tabl_Ot4et
-                For str = 0 To .Rows.Count - 1
+                For str As Integer = 0 To .Rows.Count - 1
                     If .Item("Событие", str).Style.BackColor = Color.SandyBrown Then .Rows(str).Visible = False
                 Next
             End With
@@ -1146,7 +1146,7 @@ Public Class Отчёт
             СкрытьДействия_ЛКн.Text = "•"
         Else
             With Tabl_Ot4et
-                For str = 0 To .Rows.Count - 1
+                For str As Integer = 0 To .Rows.Count - 1
                     If .Item("Событие", str).Value.ToString.Contains("Программа ОТКРЫТА") Or _
                         .Item("Событие", str).Value.ToString.Contains("Программа ЗАКРЫТА") Or _
                         .Item("Событие", str).Value.ToString.Contains("контроль звука") Or _

@@ -398,7 +398,7 @@ Partial Public Class ФормА
 #End Region
 
 #Region "                                            устанавливаем уровень определения отсут. звука в ТВ-канале"
-    Private Sub YrovenNetZvyka_CB_SelectedIndexChanged()
+    Friend Sub YrovenNetZvyka_CB_SelectedIndexChanged()
         ZakrYrovnaNetZvyka_PB.Height = 100 - Integer.Parse(Настр.YrovenNetZvyka_CB.Text)           'устанавливаем уровень определения отсут. звука в ТВ-канале
         FonNetZvyka_PB.BringToFront()
         ZakrYrovnaNetZvyka_PB.BringToFront()
