@@ -1,0 +1,18 @@
+#!/bin/bash
+# Builds ZenraVo with its stand-ins and the tests, then runs the tests under Mono (README).
+# Needs a display: uses $DISPLAY, else starts Xvfb. Starts the local SMTP server for the e-mail tests.
+set -o pipefail
+root=$(cd "$(dirname "$0")" && pwd)
+cd "$root" || exit 1
+dotnet build tests/ZenraVo.Tests.vbproj -nologo -v q || exit 1
+mkdir -p bin/mail
+if [ -z "$DISPLAY" ]; then
+  Xvfb :93 -screen 0 1280x1024x24 >/dev/null 2>&1 & xvfb=$!; export DISPLAY=:93; sleep 2
+fi
+python3 -m aiosmtpd -n -l 127.0.0.1:2525 -c aiosmtpd.handlers.Mailbox "$root/bin/mail" >/dev/null 2>&1 & smtp=$!
+sleep 1
+export MONO_IOMAP=all LANG=ru_RU.UTF-8 ALSA_CONFIG_PATH=/usr/share/alsa/alsa.conf:$root/stubs/asound.conf
+cd bin && timeout 1200 mono ZenraVo.Tests.exe 2>&1 | tee ../test.log | grep -v "^Passed: "
+rc=$?
+cd "$root"; kill $smtp ${xvfb:-} 2>/dev/null
+exit $rc

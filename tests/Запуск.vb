@@ -1,0 +1,44 @@
+Imports NUnit.Framework.Api
+Imports NUnit.Framework.Interfaces
+Imports NUnit.Framework.Internal
+
+''' <summary>
+''' Запускает тесты этой сборки в одном потоке (окна программы живут в нём) и печатает итог
+''' строкой "N passed, N failed".
+''' </summary>
+Module Запуск
+    Private Class Слушатель
+        Implements ITestListener
+        Public Sub TestStarted(ByVal test As ITest) Implements ITestListener.TestStarted
+        End Sub
+        Public Sub TestFinished(ByVal result As ITestResult) Implements ITestListener.TestFinished
+            If result.Test.IsSuite Then Return
+            Console.WriteLine(result.ResultState.Status.ToString & ": " & result.FullName)
+            If result.ResultState.Status = TestStatus.Failed Then Console.WriteLine(result.Message & vbLf & result.StackTrace)
+        End Sub
+        Public Sub TestOutput(ByVal output As TestOutput) Implements ITestListener.TestOutput
+            Console.Write(output.Text)
+        End Sub
+        Public Sub SendMessage(ByVal message As TestMessage) Implements ITestListener.SendMessage
+        End Sub
+    End Class
+
+    Private Sub Показать(ByVal Р As ITestResult)
+        If Р.ResultState.Status = TestStatus.Failed AndAlso Р.ResultState.Site <> FailureSite.Child Then
+            Console.WriteLine("Failed: " & Р.FullName & vbLf & Р.Message & vbLf & Р.StackTrace)
+        End If
+        For Each Д As ITestResult In Р.Children
+            Показать(Д)
+        Next
+    End Sub
+
+    <STAThread>
+    Function Main() As Integer
+        Dim Прогон As New NUnitTestAssemblyRunner(New DefaultTestAssemblyBuilder())
+        Прогон.Load(GetType(Запуск).Assembly, New Collections.Generic.Dictionary(Of String, Object) From {{"SynchronousEvents", True}, {"NumberOfTestWorkers", 0}})
+        Dim Итог As ITestResult = Прогон.Run(New Слушатель(), TestFilter.Empty)
+        Показать(Итог)
+        Console.WriteLine(Итог.PassCount & " passed, " & (Итог.FailCount + Итог.InconclusiveCount) & " failed")
+        Return If(Итог.FailCount = 0 AndAlso Итог.PassCount > 0, 0, 1)
+    End Function
+End Module
