@@ -3,10 +3,10 @@
 # on a pseudo-terminal and the tuner's station file in bin/. Build first: dotnet build src/ZenraVo.vbproj
 root=$(cd "$(dirname "$0")" && pwd)
 cd "$root/bin" || exit 1
-mkdir -p mail
+mkdir -p mail/tmp mail/new mail/cur
 [ -f BeholdTV.txt ] || cp "$root/stubs/user32/BeholdTV.txt" .
 if ! (exec 3<>/dev/tcp/127.0.0.1/2525) 2>/dev/null; then
-  nohup python3 -m aiosmtpd -n -l 127.0.0.1:2525 -c aiosmtpd.handlers.Mailbox "$PWD/mail" >smtp.log 2>&1 &
+  nohup /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:2525 -c aiosmtpd.handlers.Mailbox "$PWD/mail" >smtp.log 2>&1 &
 fi
 [ -f Modem/socat.pid ] && kill -0 "$(cat Modem/socat.pid)" 2>/dev/null || bash "$root/stubs/Modem/start.sh" >/dev/null
 export MONO_IOMAP=all MONO_CONFIG="$PWD/Modem/mono-pty.config" LANG=ru_RU.UTF-8 \

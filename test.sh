@@ -5,11 +5,11 @@ set -o pipefail
 root=$(cd "$(dirname "$0")" && pwd)
 cd "$root" || exit 1
 dotnet build tests/ZenraVo.Tests.vbproj -nologo -v q || exit 1
-mkdir -p bin/mail
+mkdir -p bin/mail/tmp bin/mail/new bin/mail/cur
 if [ -z "$DISPLAY" ]; then
   Xvfb :93 -screen 0 1280x1024x24 >/dev/null 2>&1 & xvfb=$!; export DISPLAY=:93; sleep 2
 fi
-python3 -m aiosmtpd -n -l 127.0.0.1:2525 -c aiosmtpd.handlers.Mailbox "$root/bin/mail" >/dev/null 2>&1 & smtp=$!
+/usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:2525 -c aiosmtpd.handlers.Mailbox "$root/bin/mail" >/dev/null 2>&1 & smtp=$!
 sleep 1
 export MONO_IOMAP=all LANG=ru_RU.UTF-8 ALSA_CONFIG_PATH=/usr/share/alsa/alsa.conf:$root/stubs/asound.conf
 cd bin && timeout 1200 mono ZenraVo.Tests.exe 2>&1 | tee ../test.log | grep -v "^Passed: "

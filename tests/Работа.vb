@@ -1,0 +1,88 @@
+''' <summary>Работа программы после отказа лицензии: окна программы, как их соединяет она сама.</summary>
+<TestFixture>
+Public Class Работа
+    Private Shared Function Настр() As ZenraVo.Настр
+        Return Forms.Настр
+    End Function
+
+    <Test>
+    Public Sub НастройкиСохраняютсяИЧитаются()
+        Настр.HranitZapisi_CB.Text = "10"
+        Настр.СМС_С_Нисп.Text = "7"
+        Среда.Нажать(Настр, "SaveObshNastr_Bttn_Click")
+        Настр.HranitZapisi_CB.Text = "90"
+        Настр.СМС_С_Нисп.Text = "0"
+        Настр.ObnovitObshNastr_Bttn_Click(Nothing, EventArgs.Empty)
+        Assert.That(Настр.HranitZapisi_CB.Text, [Is].EqualTo("10"))
+        Assert.That(Настр.СМС_С_Нисп.Text, [Is].EqualTo("7"))
+    End Sub
+
+    <Test>
+    Public Sub СтарыеОтчётыУдаляются()
+        Dim Папка As String = Path.Combine(Среда.Папка, "Отчёты")
+        Directory.CreateDirectory(Папка)
+        Dim Старый As String = Path.Combine(Папка, Format(Today.AddDays(-8), "dd.MM.yyyy") & ".txt")
+        Dim Новый As String = Path.Combine(Папка, Format(Today.AddDays(-6), "dd.MM.yyyy") & ".txt")
+        File.WriteAllText(Старый, "") : File.WriteAllText(Новый, "")
+        Настр.HranitZapisi_CB.Text = "7"
+        Настр.DelOldOt4eti()
+        Assert.That(File.Exists(Старый), [Is].False)
+        Assert.That(File.Exists(Новый), [Is].True)
+    End Sub
+
+    <Test>
+    Public Sub КонтрольПишетНетЗвукаL()
+        Dim Ст As ZenraVo.Рстанции = Forms.Рстанции
+        Ст.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
+        Assert.That(Ст.Табл_Рстанции.RowCount, [Is].EqualTo(3))
+        Настр.ContrFn_V.Checked = False
+        Настр.OutDevice_LB.SelectedIndex = 0
+        For Р As Integer = 0 To 2          ' счётчики, как их обнуляет пуск контроля
+            For Each К As String In {"LL", "RR", "Fn"}
+                Ст.Табл_Рстанции.Item(К, Р).Value = "0"
+            Next
+        Next
+        Среда.Нажать(Forms.ФормА, "NightMode_кн_клк")                      ' пороги сработок
+        Ст.Табл_Рстанции.CurrentCell = Ст.Табл_Рстанции.Item("Рстанция", 1)   ' тюнер на канал 2: L = 0
+        For Т As Integer = 1 To 4
+            Среда.Нажать(Forms.ФормА, "TimerLR_Tick")
+        Next
+        StringAssert.Contains("Радио_Два    Нет ЗВУКА L", Среда.Отчёт())
+        Assert.That(Ст.Табл_Рстанции.Item("LL", 1).Value.ToString, [Is].Not.EqualTo("0"))
+    End Sub
+
+    <Test>
+    Public Sub НесущаяНастраиваетсяИЧитается()
+        Настр.ListName_TB.Text = "FM"
+        Настр.NastrFn()
+        Assert.That(Настр.FnHwndList_Lb.Items.Count, [Is].EqualTo(1))
+        Dim Ст As ZenraVo.Рстанции = Forms.Рстанции
+        Ст.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
+        Ст.Табл_Рстанции.CurrentCell = Ст.Табл_Рстанции.Item("Рстанция", 0)
+        Assert.That(Настр.TestFn(), [Is].EqualTo("Fn ЕСТЬ"))
+        Ст.Табл_Рстанции.CurrentCell = Ст.Табл_Рстанции.Item("Рстанция", 2)
+        Assert.That(Настр.TestFn(), [Is].EqualTo("Fn НЕТ"))
+    End Sub
+
+    <Test>
+    Public Sub СМСвручнуюДоходитДоШлюза()
+        Dim Ящик As String = Path.Combine(Среда.Папка, "MainSms.outbox.txt")
+        If File.Exists(Ящик) Then File.Delete(Ящик)
+        ZenraVo.ТС.ОбновитьСМС()
+        Настр.ТекстСМС_ТБ.Text = "Проверка связи"
+        Среда.Нажать(Настр, "ОтправитьСМС_Кн_Click")
+        StringAssert.Contains("Проверка связи", File.ReadAllText(Ящик))
+        StringAssert.Contains("Иванов СМС отправлено вручную", Среда.Отчёт())
+        StringAssert.Contains("Петров СМС НЕ отправлено, т.к. номер телефона не является числом", Среда.Отчёт())
+    End Sub
+
+    <Test>
+    Public Sub EmailВручнуюДоходитДоСервера()
+        ZenraVo.ТС.ОбновитьEM()
+        Настр.ТемаEM_ТБ.Text = "Тема проверки"
+        Настр.ТекстEM_ТБ.Text = "Текст проверки"
+        Среда.Нажать(Настр, "ОтправитьEm_Кн_Click")
+        StringAssert.Contains("Иванов E-mail отправлен вручную", Среда.Отчёт())
+        Assert.That(Directory.GetFiles(Path.Combine(Среда.Папка, "mail"), "*", SearchOption.AllDirectories), [Is].Not.Empty)
+    End Sub
+End Class
