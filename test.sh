@@ -10,9 +10,10 @@ if [ -z "$DISPLAY" ]; then
   Xvfb :93 -screen 0 1280x1024x24 >/dev/null 2>&1 & xvfb=$!; export DISPLAY=:93; sleep 2
 fi
 /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:2525 -c aiosmtpd.handlers.Mailbox "$root/bin/mail" >/dev/null 2>&1 & smtp=$!
+bash stubs/Modem/start.sh stop >/dev/null; bash stubs/Modem/start.sh >/dev/null || exit 1
 sleep 1
-export MONO_IOMAP=all LANG=ru_RU.UTF-8 ALSA_CONFIG_PATH=/usr/share/alsa/alsa.conf:$root/stubs/asound.conf
+export MONO_CONFIG=$root/bin/Modem/mono-pty.config MONO_IOMAP=all LANG=ru_RU.UTF-8 ALSA_CONFIG_PATH=/usr/share/alsa/alsa.conf:$root/stubs/asound.conf
 cd bin && timeout 1200 mono ZenraVo.Tests.exe 2>&1 | tee ../test.log | grep -v "^Passed: "
 rc=$?
-cd "$root"; kill $smtp ${xvfb:-} 2>/dev/null
+cd "$root"; kill $smtp ${xvfb:-} 2>/dev/null; bash stubs/Modem/start.sh stop >/dev/null
 exit $rc

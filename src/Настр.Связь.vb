@@ -334,12 +334,12 @@ Partial Public Class Настр
     ''' <summary>Пишет команду в порт и ждёт (до 10 с) ответа Ждать; False при ERROR или без ответа.</summary>
     Private Function МодемКоманда(ByVal Команда As String, ByVal Ждать As String) As Boolean
         Dim Ответ As String = ""
-        SMSport.ReadExisting()
+        If SMSport.BytesToRead > 0 Then SMSport.ReadExisting()
         SMSport.Write(Команда)
         Dim Срок As Date = Now.AddSeconds(10)
         Do While Now < Срок
             Threading.Thread.Sleep(50)
-            Ответ &= SMSport.ReadExisting()
+            If SMSport.BytesToRead > 0 Then Ответ &= SMSport.ReadExisting()
             If Ответ.Contains("ERROR") Then Return False
             If Ответ.Contains(Ждать) Then Return True
         Loop

@@ -86,3 +86,31 @@ Public Class Работа
         Assert.That(Directory.GetFiles(Path.Combine(Среда.Папка, "mail"), "*", SearchOption.AllDirectories), [Is].Not.Empty)
     End Sub
 End Class
+
+<TestFixture>
+Public Class Модем
+    <Test>
+    Public Sub СМСчерезМодемИОшибкаПорта()
+        Dim Н As ZenraVo.Настр = Forms.Настр
+        Dim Ящик As String = Path.Combine(Среда.Папка, "Modem", "Modem.outbox.txt")
+        If File.Exists(Ящик) Then File.Delete(Ящик)
+        Н.Модем_тчк.Checked = True
+        Н.Шлюз_тчк.Checked = False
+        Н.ПаузаМеждуСМС_нисп.Text = "0"
+        Среда.Нажать(Н, "RefreshPorts_bttn_Click")
+        Assert.That(Н.Port_CB.Items.Contains("/dev/ttyUSB7"))
+        Н.Connectt("/dev/ttyUSB99")
+        Assert.That(Н.Port_CB.BackColor, [Is].EqualTo(Color.Red))
+        Н.Port_CB.Text = "/dev/ttyUSB7"
+        Н.Connect_кн_Click(Nothing, EventArgs.Empty)
+        Assert.That(Н.Port_CB.BackColor, [Is].EqualTo(Color.Green))
+        ZenraVo.ТС.ОбновитьСМС()
+        Н.ТекстСМС_ТБ.Text = "Модем на связи"
+        Среда.Нажать(Н, "ОтправитьСМС_Кн_Click")
+        StringAssert.Contains("Модем на связи", File.ReadAllText(Ящик))
+        Н.ClosePort_кн_Click(Nothing, EventArgs.Empty)
+        Assert.That(Н.Port_CB.BackColor, [Is].EqualTo(Color.Red))
+        Н.Модем_тчк.Checked = False
+        Н.Шлюз_тчк.Checked = True
+    End Sub
+End Class
