@@ -9,6 +9,7 @@ mkdir -p bin/mail/tmp bin/mail/new bin/mail/cur
 if [ -z "$DISPLAY" ]; then
   Xvfb :93 -screen 0 1280x1024x24 >/dev/null 2>&1 & xvfb=$!; export DISPLAY=:93; sleep 2
 fi
+pkill -f "aiosmtpd -n -l 127.0.0.1:2525"; sleep 0.5
 /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:2525 -c aiosmtpd.handlers.Mailbox "$root/bin/mail" >/dev/null 2>&1 & smtp=$!
 bash stubs/Modem/start.sh stop >/dev/null; bash stubs/Modem/start.sh >/dev/null || exit 1
 sleep 1
