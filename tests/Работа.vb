@@ -52,6 +52,34 @@ Public Class Работа
     End Sub
 
     <Test>
+    Public Sub ПорогТишиныНаГлавномОкнеИВКонтроле()
+        Dim Ст As ZenraVo.Рстанции = Forms.Рстанции
+        Ст.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
+        For Р As Integer = 0 To 2
+            For Each К As String In {"LL", "RR", "Fn"}
+                Ст.Табл_Рстанции.Item(К, Р).Value = "0"
+            Next
+        Next
+        Настр.ContrFn_V.Checked = False
+        Настр.OutDevice_LB.SelectedIndex = 0
+        Настр.YrovenNetZvyka_CB.SelectedItem = "80"
+        Assert.That(Forms.ФормА.ZakrYrovnaNetZvyka_PB.Height, [Is].EqualTo(20))
+        Ст.Табл_Рстанции.CurrentCell = Ст.Табл_Рстанции.Item("Рстанция", 0)   ' канал 1: L 70, R 65
+        For Т As Integer = 1 To 4
+            Среда.Нажать(Forms.ФормА, "TimerLR_Tick")
+        Next
+        Настр.YrovenNetZvyka_CB.SelectedItem = "16"
+        StringAssert.Contains("Радио_Один    Нет ЗВУКА 1 раз", Среда.Отчёт())
+    End Sub
+
+    <Test>
+    Public Sub ОПрограммеОткрываетсяИзНастроек()
+        Среда.Нажать(Настр, "About_Bttn_Click")
+        Assert.That(Forms.About.Visible, [Is].True)
+        Forms.About.Hide()
+    End Sub
+
+    <Test>
     Public Sub НесущаяНастраиваетсяИЧитается()
         Настр.ListName_TB.Text = "FM"
         Настр.NastrFn()
