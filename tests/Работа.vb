@@ -142,3 +142,57 @@ Public Class Модем
         Н.Шлюз_тчк.Checked = True
     End Sub
 End Class
+
+<TestFixture>
+Public Class Оповещения
+    Private Shared Function Настр() As ZenraVo.Настр
+        Return Forms.Настр
+    End Function
+
+    Private Shared Function Писем() As Integer
+        Return Directory.GetFiles(Path.Combine(Среда.Папка, "mail"), "*", SearchOption.AllDirectories).Length
+    End Function
+
+    <Test>
+    Public Sub ОбновлениеСМСпоказываетБалансЦенуОператора()
+        ZenraVo.ТС.ОбновитьСМС()
+        Assert.That(Double.Parse(Настр.Баланс_Л.Text), [Is].GreaterThan(0))
+        Assert.That(Настр.Tabl_СМС.Item("ОператорСС", 0).Value, [Is].EqualTo("МТС"))
+        Assert.That(CDbl(Настр.Tabl_СМС.Item("Стоимость", 0).Value), [Is].EqualTo(1.5))
+    End Sub
+
+    <Test>
+    Public Sub СохранениеСМСиEmailЧитаетсяОбратно()
+        ZenraVo.ТС.ОбновитьСМС()
+        ZenraVo.ТС.СохрНастрСМС()
+        Настр.Проект_ТБ.Text = "другой"
+        ZenraVo.ТС.ОбновитьСМС()
+        Assert.That(Настр.Проект_ТБ.Text, [Is].EqualTo("zenravo"))
+        Assert.That(Настр.Tabl_СМС.Item("Nтелефона", 0).Value, [Is].EqualTo("89123456789"))
+        ZenraVo.ТС.ОбновитьEM()
+        ZenraVo.ТС.СохрНастрEM()
+        Настр.Порт.Text = "1"
+        ZenraVo.ТС.ОбновитьEM()
+        Assert.That(Настр.Порт.Text, [Is].EqualTo("2525"))
+        Assert.That(Настр.Tabl_EM.Item("ЭлПочта", 0).Value, [Is].EqualTo("ivanov@localhost"))
+        Настр.Пароль.Text = ""
+        ZenraVo.ТС.СохрНастрEM()
+        Assert.That(Настр.Табло_Em.Text, [Is].EqualTo("Не все поля заполнены."))
+        ZenraVo.ТС.ОбновитьEM()
+    End Sub
+
+    <Test>
+    Public Sub ТревогиКонтроляДоходятСМСиПисьмом()
+        ZenraVo.ТС.ОбновитьСМС()
+        ZenraVo.ТС.ОбновитьEM()
+        Настр.СМС_С_Нисп.Text = "0" : Настр.СМС_По_Нисп.Text = "24"
+        Настр.EM_С_Нисп.Text = "0" : Настр.EM_По_Нисп.Text = "24"
+        Dim Было As Integer = Писем()
+        Dim Ф As ZenraVo.ФормА = Forms.ФормА
+        Ф.СМСзам = "Радио_Два(L3)" : Ф.СМСзамN = 1
+        Ф.EMзам = "Радио_Два(L3)" : Ф.EMзамN = 1
+        Ф.GetType().GetMethod("Send_СМСув", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ф, Nothing)
+        StringAssert.Contains("Нет звука 1: Радио_Два(L3)", File.ReadAllText(Path.Combine(Среда.Папка, "MainSms.outbox.txt")))
+        Assert.That(Писем(), [Is].EqualTo(Было + 1))
+    End Sub
+End Class
