@@ -196,3 +196,63 @@ Public Class Оповещения
         Assert.That(Писем(), [Is].EqualTo(Было + 1))
     End Sub
 End Class
+
+<TestFixture>
+Public Class Тюнер
+    <Test>
+    Public Sub СледующийКаналПереключаетТюнер()
+        Dim Ст As ZenraVo.Рстанции = Forms.Рстанции
+        Ст.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
+        Ст.Табл_Рстанции.CurrentCell = Ст.Табл_Рстанции.Item("Рстанция", 0)
+        Среда.Нажать(Forms.ФормА, "NextCh_Bttn_Click")
+        Assert.That(Forms.ФормА.nChnl_lbl.Text, [Is].EqualTo("2"))
+        Assert.That(Forms.ФормА.ChnlName_lbl.Text, [Is].EqualTo("Радио_Два"))
+    End Sub
+
+    <Test>
+    Public Sub СтанцииЧитаютсяИзФайлаКаналовТюнера()
+        Dim Папка As String = Path.Combine(Среда.Папка, "BeholdTV", "Channels", "FM")
+        Directory.CreateDirectory(Папка)
+        File.WriteAllLines(Path.Combine(Папка, "FM.ini"), {"[FM1]", "Name=Альфа", "SkipThis=0", "Frequency=10170", "[FM2]", "Name=Бета", "SkipThis=1", "Frequency=10420"})
+        Dim Н As ZenraVo.Настр = Forms.Настр
+        Н.BeholdPyt_TB.Text = Path.Combine(Среда.Папка, "BeholdTV")
+        Н.Instance_CB.Text = ""
+        Н.ListName_TB.Text = "FM"
+        Н.RefreshChnlsFromBehold_INI_кн_Click(Nothing, EventArgs.Empty)
+        Dim Т As DataGridView = Forms.Рстанции.Табл_Рстанции
+        Assert.That(Т.RowCount, [Is].EqualTo(2))
+        Assert.That(Т.Item("Рстанция", 1).Value, [Is].EqualTo("Бета"))
+        Assert.That(Т.Item("V_рс", 0).Value, [Is].True)
+        Assert.That(Т.Item("V_рс", 1).Value, [Is].Null)
+    End Sub
+
+    <Test>
+    Public Sub РасписаниеОтключаетКонтрольСтанции()
+        Dim Ст As ZenraVo.Рстанции = Forms.Рстанции
+        Ст.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
+        Ст.Табл_Рстанции.Item("Вкл", 0).Value = Format(Now.AddHours(1), "HH:00")
+        Ст.Табл_Рстанции.Item("Откл", 0).Value = Format(Now.AddHours(2), "HH:00")
+        Forms.ФормА.ПровВремениВклОтклКонтроляРст(New Label())
+        Assert.That(Ст.Табл_Рстанции.Item("Вкл", 0).Style.ForeColor, [Is].EqualTo(Color.OrangeRed))
+        StringAssert.Contains("Радио_Один    Контр р/ст ВЫКЛюч по расписанию", Среда.Отчёт())
+    End Sub
+
+    <Test>
+    Public Sub ПрослушкаИЗвукТюнера()
+        Dim Н As ZenraVo.Настр = Forms.Настр
+        Dim Ф As ZenraVo.ФормА = Forms.ФормА
+        Н.InDevice_LB.SelectedIndex = 0
+        Среда.Нажать(Ф, "GromkProsl_Bttn_Click")
+        Assert.That(Ф.SoundOnOff_V.Checked, [Is].True)
+        Среда.Нажать(Ф, "GromkProsl_Bttn_Click")
+        Assert.That(Ф.SoundOnOff_V.Checked, [Is].False)
+        Н.OutDevice_LB.SelectedIndex = 0
+        Forms.Рстанции.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
+        Forms.Рстанции.Табл_Рстанции.CurrentCell = Forms.Рстанции.Табл_Рстанции.Item("Рстанция", 0)
+        Dim Выход As Object = Н.OutDevice_LB.SelectedItem
+        Assert.That(Выход.AudioMeterInformation.PeakValues(0), [Is].GreaterThan(0))
+        Среда.Нажать(Ф, "GrBeholda_Bttn_Click")
+        Assert.That(Выход.AudioMeterInformation.PeakValues(0), [Is].EqualTo(0))
+        Среда.Нажать(Ф, "GrBeholda_Bttn_Click")
+    End Sub
+End Class
