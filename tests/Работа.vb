@@ -255,4 +255,25 @@ Public Class Тюнер
         Assert.That(Выход.AudioMeterInformation.PeakValues(0), [Is].EqualTo(0))
         Среда.Нажать(Ф, "GrBeholda_Bttn_Click")
     End Sub
+
+    <Test>
+    Public Sub АвтопрослушкаВключаетсяИОтключается()
+        Dim Ф As ZenraVo.ФормА = Forms.ФормА
+        Forms.Рстанции.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
+        Forms.Настр.InDevice_LB.SelectedIndex = 0
+        Среда.Нажать(Ф, "Автопрослушка_кн_Click")
+        Assert.That(Ф.Автопрослушка_идёт, [Is].True)
+        Среда.Нажать(Ф, "Автопрослушка_кн_Click")
+        Assert.That(Ф.Автопрослушка_идёт, [Is].False)
+    End Sub
+
+    <Test>
+    Public Sub ОбновлениеЗвуковыхУстройств()
+        Dim Н As ZenraVo.Настр = Forms.Настр
+        Среда.Нажать(Н, "ОбновитьВЫХустрва_кн_Click")
+        Среда.Нажать(Н, "ОбновитьВХустрва_кн_Click")
+        Assert.That(Н.OutDevice_LB.Items.Count, [Is].EqualTo(1))
+        StringAssert.Contains("Speakers", Н.OutDevice_LB.Items(0).ToString)
+        StringAssert.Contains("Line In", Н.InDevice_LB.Items(0).ToString)
+    End Sub
 End Class
