@@ -277,3 +277,26 @@ Public Class Тюнер
         StringAssert.Contains("Line In", Н.InDevice_LB.Items(0).ToString)
     End Sub
 End Class
+
+<TestFixture>
+Public Class Регистрация
+    <Test>
+    Public Sub ЗапросНаРегистрациюУходитПисьмом()
+        Dim А As ZenraVo.About = Forms.About
+        А.Show()
+        Среда.Нажать(А, "Рли_Л_Click")
+        Dim Р As ZenraVo.Registr_Frm = Forms.Registr_Frm
+        Assert.That(Р.Visible, [Is].True)
+        Среда.Нажать(Р, "ОбновитьСписокДисков_кн_Click")
+        Assert.That(CType(Среда.Элемент(Р, "СписокДисков_ЛБ"), ListBox).Items.Count, [Is].GreaterThan(0))
+        CType(Среда.Элемент(Р, "СписокДисков_ЛБ"), ListBox).SelectedIndex = 0
+        Среда.Элемент(Р, "ИмяПольз_ТБ").Text = "Иван"
+        Среда.Элемент(Р, "ЭлПочта_ТБ").Text = "ivan@localhost"
+        Dim Было As Integer = Directory.GetFiles(Path.Combine(Среда.Папка, "mail"), "*", SearchOption.AllDirectories).Length
+        Среда.Нажать(Р, "SendZaprosNaRegistr_Bttn_Click")
+        StringAssert.Contains("OTПPAВЛЕHА", Среда.Элемент(Р, "Табло").Text)
+        Assert.That(Directory.GetFiles(Path.Combine(Среда.Папка, "mail"), "*", SearchOption.AllDirectories).Length, [Is].EqualTo(Было + 1))
+        Assert.That(Directory.GetFiles(Среда.Папка, "*.dkl"), [Is].Empty)
+        Р.Hide() : А.Hide()
+    End Sub
+End Class

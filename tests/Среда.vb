@@ -22,6 +22,11 @@ Public Class Среда
         Окно.GetType().GetMethod(Обработчик, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).Invoke(Окно, {Окно, EventArgs.Empty})
     End Sub
 
+    ''' <summary>Закрытый элемент окна по имени.</summary>
+    Public Shared Function Элемент(ByVal Окно As Object, ByVal Имя As String) As Control
+        Return Окно.GetType().GetProperty(Имя, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(Окно)
+    End Function
+
     <OneTimeSetUp>
     Public Sub Старт()
         For Each П As String In {"Пользователи", "Отчёты", "Shiffts"}
