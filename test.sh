@@ -1,5 +1,6 @@
 #!/bin/bash
-# Builds ZenraVo with its stand-ins and the tests, then runs the tests under Mono (README).
+# Builds ZenraVo with its stand-ins and the tests, then runs the tests under Mono (README);
+# an argument runs only the test classes whose name matches it (a regular expression).
 # Needs a display: uses $DISPLAY, else starts Xvfb. Starts the local SMTP server for the e-mail tests.
 set -o pipefail
 root=$(cd "$(dirname "$0")" && pwd)
@@ -14,7 +15,7 @@ pkill -f "aiosmtpd -n -l 127.0.0.1:2525"; sleep 0.5
 bash stubs/Modem/start.sh stop >/dev/null; bash stubs/Modem/start.sh >/dev/null || exit 1
 sleep 1
 export MONO_CONFIG=$root/bin/Modem/mono-pty.config MONO_IOMAP=all LANG=ru_RU.UTF-8 ALSA_CONFIG_PATH=/usr/share/alsa/alsa.conf:$root/stubs/asound.conf
-cd bin && timeout 1200 mono ZenraVo.Tests.exe 2>&1 | tee ../test.log | grep -v "^Passed: "
+cd bin && timeout 1200 mono ZenraVo.Tests.exe "$@" 2>&1 | tee ../test.log | grep -v "^Passed: "
 rc=$?
 cd "$root"; kill $smtp ${xvfb:-} 2>/dev/null; bash stubs/Modem/start.sh stop >/dev/null
 exit $rc

@@ -3,7 +3,8 @@ Imports NUnit.Framework.Interfaces
 Imports NUnit.Framework.Internal
 
 ''' <summary>
-''' Запускает тесты этой сборки в одном потоке (окна программы живут в нём) и печатает итог
+''' Запускает тесты этой сборки (с аргументом: только классов, чьё имя подходит под образец) в одном
+''' потоке (окна программы живут в нём) и печатает итог
 ''' строкой "N passed, N failed".
 ''' </summary>
 Module Запуск
@@ -33,10 +34,10 @@ Module Запуск
     End Sub
 
     <STAThread>
-    Function Main() As Integer
+    Function Main(ByVal Аргументы() As String) As Integer
         Dim Прогон As New NUnitTestAssemblyRunner(New DefaultTestAssemblyBuilder())
         Прогон.Load(GetType(Запуск).Assembly, New Collections.Generic.Dictionary(Of String, Object) From {{"SynchronousEvents", True}, {"NumberOfTestWorkers", 0}})
-        Dim Итог As ITestResult = Прогон.Run(New Слушатель(), TestFilter.Empty)
+        Dim Итог As ITestResult = Прогон.Run(New Слушатель(), If(Аргументы.Length = 0, TestFilter.Empty, TestFilter.FromXml(TNode.FromXml("<filter><class re='1'>" & Аргументы(0) & "</class></filter>"))))
         Показать(Итог)
         Console.WriteLine(Итог.PassCount & " passed, " & (Итог.FailCount + Итог.InconclusiveCount) & " failed")
         Return If(Итог.FailCount = 0 AndAlso Итог.PassCount > 0, 0, 1)
