@@ -52,6 +52,31 @@ Public Class Работа
     End Sub
 
     <Test>
+    Public Sub КонтрольПишетНетНесущей()
+        Настр.ListName_TB.Text = "FM"
+        Настр.NastrFn()
+        Настр.FnHwndList_Lb.SelectedIndex = 0
+        Dim Ст As ZenraVo.Рстанции = Forms.Рстанции
+        Ст.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
+        For Р As Integer = 0 To 2
+            For Each К As String In {"LL", "RR", "Fn"}
+                Ст.Табл_Рстанции.Item(К, Р).Value = "0"
+            Next
+        Next
+        Настр.ContrFn_V.Checked = True
+        Настр.Проверок_Fn_за_1_цикл_опроса_CB.Text = "1"
+        Настр.OutDevice_LB.SelectedIndex = 0
+        Среда.Нажать(Forms.ФормА, "NightMode_кн_клк")
+        Ст.Табл_Рстанции.CurrentCell = Ст.Табл_Рстанции.Item("Рстанция", 2)   ' канал 3: звук есть, несущей нет
+        For Т As Integer = 1 To 4
+            Среда.Нажать(Forms.ФормА, "TimerLR_Tick")
+        Next
+        Настр.ContrFn_V.Checked = False
+        StringAssert.Contains("Радио_Три    Нет НЕСУЩЕЙ 1 раз", Среда.Отчёт())
+        Assert.That(Ст.Табл_Рстанции.Item("Fn", 2).Value.ToString, [Is].EqualTo("1"))
+    End Sub
+
+    <Test>
     Public Sub ПорогТишиныНаГлавномОкнеИВКонтроле()
         Dim Ст As ZenraVo.Рстанции = Forms.Рстанции
         Ст.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
