@@ -4,6 +4,8 @@
 root=$(cd "$(dirname "$0")" && pwd)
 cd "$root/bin" || exit 1
 mkdir -p mail/tmp mail/new mail/cur
+# The registration request falls back to the vendor's FTP host when mail fails: it points at this machine.
+grep -q "ftp.vendor.example" /etc/hosts || echo "127.0.0.1 ftp.vendor.example" >>/etc/hosts
 [ -f BeholdTV.txt ] || cp "$root/stubs/user32/BeholdTV.txt" .
 if ! (exec 3<>/dev/tcp/127.0.0.1/2525) 2>/dev/null; then
   nohup /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:2525 -c aiosmtpd.handlers.Mailbox "$PWD/mail" >smtp.log 2>&1 &

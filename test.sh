@@ -7,6 +7,8 @@ root=$(cd "$(dirname "$0")" && pwd)
 cd "$root" || exit 1
 dotnet build tests/ZenraVo.Tests.vbproj -nologo -v q || exit 1
 mkdir -p bin/mail/tmp bin/mail/new bin/mail/cur
+# The registration request falls back to the vendor's FTP host when mail fails: it points at this machine.
+grep -q "ftp.vendor.example" /etc/hosts || echo "127.0.0.1 ftp.vendor.example" >>/etc/hosts
 if [ -z "$DISPLAY" ]; then
   Xvfb :93 -screen 0 1280x1024x24 >/dev/null 2>&1 & xvfb=$!; export DISPLAY=:93; sleep 2
 fi

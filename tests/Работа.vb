@@ -306,7 +306,7 @@ End Class
 <TestFixture>
 Public Class Регистрация
     <Test>
-    Public Sub ЗапросНаРегистрациюУходитПисьмом()
+    Public Sub ЗапросНаРегистрациюУходитПисьмомАБезСервераНет()
         Dim А As ZenraVo.About = Forms.About
         А.Show()
         Среда.Нажать(А, "Рли_Л_Click")
@@ -321,6 +321,11 @@ Public Class Регистрация
         Среда.Нажать(Р, "SendZaprosNaRegistr_Bttn_Click")
         StringAssert.Contains("OTПPAВЛЕHА", Среда.Элемент(Р, "Табло").Text)
         Assert.That(Directory.GetFiles(Path.Combine(Среда.Папка, "mail"), "*", SearchOption.AllDirectories).Length, [Is].EqualTo(Было + 1))
+        Assert.That(Directory.GetFiles(Среда.Папка, "*.dkl"), [Is].Empty)
+        Forms.Настр.Порт.Text = "9"                   ' сервер почты недоступен, FTP поставщика тоже (hosts: 127.0.0.1)
+        Среда.Нажать(Р, "SendZaprosNaRegistr_Bttn_Click")
+        ZenraVo.ТС.ОбновитьEM()
+        StringAssert.Contains("HЕ УДAЛOCЬ", Среда.Элемент(Р, "Табло").Text)
         Assert.That(Directory.GetFiles(Среда.Папка, "*.dkl"), [Is].Empty)
         Р.Hide() : А.Hide()
     End Sub
