@@ -52,28 +52,28 @@ Public Class Работа
     End Sub
 
     <Test>
-    Public Sub КонтрольПишетНетНесущей()
+    Public Sub ПускКонтроляНетНесущейОстанов()
         Настр.ListName_TB.Text = "FM"
         Настр.NastrFn()
         Настр.FnHwndList_Lb.SelectedIndex = 0
         Dim Ст As ZenraVo.Рстанции = Forms.Рстанции
         Ст.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
-        For Р As Integer = 0 To 2
-            For Each К As String In {"LL", "RR", "Fn"}
-                Ст.Табл_Рстанции.Item(К, Р).Value = "0"
-            Next
-        Next
         Настр.ContrFn_V.Checked = True
         Настр.Проверок_Fn_за_1_цикл_опроса_CB.Text = "1"
         Настр.OutDevice_LB.SelectedIndex = 0
-        Среда.Нажать(Forms.ФормА, "NightMode_кн_клк")
         Ст.Табл_Рстанции.CurrentCell = Ст.Табл_Рстанции.Item("Рстанция", 2)   ' канал 3: звук есть, несущей нет
+        Forms.ФормА.StartControl_Bttn_Click(Nothing, EventArgs.Empty)
+        Assert.That(Forms.ФормА.TimerLR.Enabled, [Is].True)
         For Т As Integer = 1 To 4
             Среда.Нажать(Forms.ФормА, "TimerLR_Tick")
         Next
+        Forms.ФормА.StopControl_Bttn_Click(Nothing, EventArgs.Empty)
         Настр.ContrFn_V.Checked = False
+        StringAssert.Contains("НАЧАЛИ контроль", Среда.Отчёт())
         StringAssert.Contains("Радио_Три    Нет НЕСУЩЕЙ 1 раз", Среда.Отчёт())
+        StringAssert.Contains("ОСТАНОВИЛИ контроль", Среда.Отчёт())
         Assert.That(Ст.Табл_Рстанции.Item("Fn", 2).Value.ToString, [Is].EqualTo("1"))
+        Assert.That(Forms.ФормА.TimerLR.Enabled, [Is].False)
     End Sub
 
     <Test>
