@@ -293,6 +293,19 @@ Public Class Тюнер
     End Sub
 
     <Test>
+    Public Sub ИндикаторУровняИПроверкаЗвука()
+        Dim Ф As ZenraVo.ФормА = Forms.ФормА
+        Forms.Настр.OutDevice_LB.SelectedIndex = 0
+        Forms.Рстанции.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
+        Forms.Рстанции.Табл_Рстанции.CurrentCell = Forms.Рстанции.Табл_Рстанции.Item("Рстанция", 0)   ' L 70, R 65
+        Среда.Нажать(Ф, "TimerInd_Tick")
+        Assert.That(Ф.L_lbl.Text & Ф.R_lbl.Text, [Is].EqualTo("76"))
+        Assert.That(Ф.Zakr_LL.Height, [Is].EqualTo(30))
+        Среда.Нажать(Ф, "SoundCheck_Bttn_Click")
+        StringAssert.EndsWith("Trevoga.wav", Forms.PLRs.WMP_F.URL)
+    End Sub
+
+    <Test>
     Public Sub ОбновлениеЗвуковыхУстройств()
         Dim Н As ZenraVo.Настр = Forms.Настр
         Среда.Нажать(Н, "ОбновитьВЫХустрва_кн_Click")
