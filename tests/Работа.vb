@@ -127,6 +127,12 @@ Public Class Работа
         StringAssert.Contains("Проверка связи", File.ReadAllText(Ящик))
         StringAssert.Contains("Иванов СМС отправлено вручную", Среда.Отчёт())
         StringAssert.Contains("Петров СМС НЕ отправлено, т.к. номер телефона не является числом", Среда.Отчёт())
+        Assert.That(Настр.Tabl_СМС.Item("Получатель", 0).Style.BackColor, [Is].Not.EqualTo(Color.LightGoldenrodYellow))
+        Настр.СброситьЦветаСМС()
+        Assert.That(Настр.Tabl_СМС.Item("Получатель", 0).Style.BackColor, [Is].EqualTo(Color.LightGoldenrodYellow))
+        Настр.GetType().GetMethod("ClearTable_Bttn_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Настр, {Настр.ClearTableСМС_Bttn, EventArgs.Empty})
+        Assert.That(Настр.Tabl_СМС.Rows(0).IsNewRow)
+        ZenraVo.ТС.ОбновитьСМС()
     End Sub
 
     <Test>
