@@ -101,6 +101,7 @@ Public Class Работа
     Public Sub ОПрограммеОткрываетсяИзНастроек()
         Среда.Нажать(Настр, "About_Bttn_Click")
         Assert.That(Forms.About.Visible, [Is].True)
+        Assert.That(Forms.About.Vers_Lbl.Text, [Is].EqualTo("Версия  1.0.0.0"))
         Forms.About.Hide()
     End Sub
 
