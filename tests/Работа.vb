@@ -18,6 +18,17 @@ Public Class Работа
     End Sub
 
     <Test>
+    Public Sub ОкнаПрилипаютКГлавномуОкну()
+        Dim Ф As ZenraVo.ФормА = Forms.ФормА
+        Настр.РСсправа_тчк.Checked = True
+        Настр.ОТЧЁТснизуРСт_тчк.Checked = True
+        Настр.GetType().GetMethod("ПРИЛИПАНИЕ_ОТЧЁТ_РСт_тчк_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Настр, {Настр.ОТЧЁТснизуРСт_тчк, EventArgs.Empty})
+        Assert.That(Forms.Рстанции.Left, [Is].EqualTo(Ф.Left + Ф.Width))
+        Assert.That(Forms.Рстанции.Top + Forms.Рстанции.Height, [Is].EqualTo(Ф.Top + Ф.Height))
+        Assert.That(Forms.Отчёт.Location, [Is].EqualTo(New Point(Forms.Рстанции.Left, Forms.Рстанции.Bottom)))
+    End Sub
+
+    <Test>
     Public Sub СтарыеОтчётыУдаляются()
         Dim Папка As String = Path.Combine(Среда.Папка, "Отчёты")
         Directory.CreateDirectory(Папка)
