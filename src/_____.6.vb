@@ -598,8 +598,6 @@ Public Class Отчёт
 
         ВыборкаПоКАНАЛУ(sender, e)
         ВыборкаПоСОБЫТИЮ(sender, e)
-        ' The event filter can make "1 раз" rows visible again for all stations, so the chosen
-        ' station is enforced once more here.
         If Kanal_CB.Text <> "ВСЁ" And Kanal_CB.Text <> "ТОЛЬКО р/станции" Then
             With Tabl_Ot4et
                 For st = 0 To .Rows.Count - 1
@@ -717,7 +715,7 @@ Public Class Отчёт
                     If Not .Item("Событие", st).Value.ToString.Contains("Нет ЗВУКА") Then .Rows(st).Visible = False
                     ' And binds tighter than Or, so this reads as (no sound and "1 раз") or (no
                     ' carrier and "1 раз").
-                    If .Item("Событие", st).Value.ToString.Contains("Нет ЗВУКА") And .Item("Событие", st).Value.ToString.Contains("1 раз") Or .Item("Событие", st).Value.ToString.Contains("Нет НЕСУЩЕЙ") And .Item("Событие", st).Value.ToString.Contains("1 раз") Then .Rows(st).Visible = False
+                    If .Item("Событие", st).Value.ToString.Contains("Нет ЗВУКА") And .Item("Событие", st).Value.ToString.Contains(" 1 раз") Or .Item("Событие", st).Value.ToString.Contains("Нет НЕСУЩЕЙ") And .Item("Событие", st).Value.ToString.Contains(" 1 раз") Then .Rows(st).Visible = False
                 Next
             End With
         ElseIf Sobitie_CB.Text.Contains("Звук ВОССТАНОВЛЕН") Then
@@ -765,18 +763,18 @@ Public Class Отчёт
 
             'Показ прерывистых контролей звука
             If СкрытьНеконкретные_ЛКн.Text = "" Then
-                ' СкрытьНеконкретные_ЛКн.Text works as a flag: "" hides the "1 раз" sound rows and
-                ' "•" shows them. The show branch makes them visible for every station, which is
-                ' why callers apply the channel filter again afterwards.
+                ' СкрытьНеконкретные_ЛКн.Text works as a flag: "" hides the " 1 раз" sound rows and
+                ' "•" shows them, only for the station chosen in Kanal_CB (" 1 раз" with the space,
+                ' so "11 раз" is not taken for a one-time row).
                 With Tabl_Ot4et
                     For st = 0 To .Rows.Count - 1
-                        If .Item("Событие", st).Value.ToString.Contains("Нет ЗВУКА") And .Item("Событие", st).Value.ToString.Contains("1 раз") Then .Rows(st).Visible = False
+                        If .Item("Событие", st).Value.ToString.Contains("Нет ЗВУКА") And .Item("Событие", st).Value.ToString.Contains(" 1 раз") Then .Rows(st).Visible = False
                     Next
                 End With
             Else
                 With Tabl_Ot4et
                     For st = 0 To .Rows.Count - 1
-                        If .Item("Событие", st).Value.ToString.Contains("Нет ЗВУКА") And .Item("Событие", st).Value.ToString.Contains("1 раз") Then .Rows(st).Visible = True
+                        If .Item("Событие", st).Value.ToString.Contains("Нет ЗВУКА") And .Item("Событие", st).Value.ToString.Contains(" 1 раз") And (Kanal_CB.Text = "ВСЁ" Or Kanal_CB.Text = "ТОЛЬКО р/станции" Or .Item("Рстанция", st).Value = Kanal_CB.Text) Then .Rows(st).Visible = True
                     Next
                 End With
             End If
@@ -897,7 +895,7 @@ Public Class Отчёт
                         Next
 
                     ElseIf (.Item("Событие", str).Value.ToString.Contains("Нет ЗВУКА") Or .Item("Событие", str).Value.ToString.Contains("Нет НЕСУЩЕЙ")) And .Item("Событие", str).Value.ToString.Contains(" 1 раз") Then
-                        ' This branch tests " 1 раз" with a leading space, unlike the filters. The
+                        ' This branch tests " 1 раз" with a leading space, like the filters. The
                         ' SandyBrown set here is what СкрытьНеконкретные_ЛКн_Click searches for,
                         ' so both places must use the same colour.
                         For i = 0 To .ColumnCount - 1
