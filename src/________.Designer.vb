@@ -348,7 +348,6 @@ Partial Class Рстанции
         Me.Рстанция.MaxInputLength = 20
         Me.Рстанция.MinimumWidth = 96
         Me.Рстанция.Name = "Рстанция"
-        Me.Рстанция.ReadOnly = True
         Me.Рстанция.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.Рстанция.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.Рстанция.ToolTipText = "Название радиостанции"
@@ -369,7 +368,6 @@ Partial Class Рстанции
         Me.Частота.MaxInputLength = 6
         Me.Частота.MinimumWidth = 50
         Me.Частота.Name = "Частота"
-        Me.Частота.ReadOnly = True
         Me.Частота.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.Частота.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.Частота.ToolTipText = "Частота, МГц        Например:  98,6        Ни на что не влияет. Отображается чи" & _
@@ -462,7 +460,6 @@ Partial Class Рстанции
         Me.Вкл.MaxInputLength = 5
         Me.Вкл.MinimumWidth = 36
         Me.Вкл.Name = "Вкл"
-        Me.Вкл.ReadOnly = True
         Me.Вкл.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.Вкл.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.Вкл.ToolTipText = "Время ВКЛючения контроля наличия полезного звукового сигнала/несущей"
@@ -480,7 +477,6 @@ Partial Class Рстанции
         Me.Откл.MaxInputLength = 5
         Me.Откл.MinimumWidth = 36
         Me.Откл.Name = "Откл"
-        Me.Откл.ReadOnly = True
         Me.Откл.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.Откл.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.Откл.ToolTipText = "Время ОТКЛючения контроля наличия полезного звукового сигнала/несущей"
@@ -493,7 +489,6 @@ Partial Class Рстанции
         Me.Получатель.MaxInputLength = 20
         Me.Получатель.MinimumWidth = 172
         Me.Получатель.Name = "Получатель"
-        Me.Получатель.ReadOnly = True
         Me.Получатель.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.Получатель.ToolTipText = "Имя владельца р/станции"
         Me.Получатель.Width = 172
@@ -505,7 +500,6 @@ Partial Class Рстанции
         Me.Nтелефона.MaxInputLength = 12
         Me.Nтелефона.MinimumWidth = 104
         Me.Nтелефона.Name = "Nтелефона"
-        Me.Nтелефона.ReadOnly = True
         Me.Nтелефона.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.Nтелефона.ToolTipText = "Номер телефона владельца р/станции для отправки ему СМС-оповещений (только о об ав" & _
             "ариях и восстановлениях вещания)"

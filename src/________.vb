@@ -770,6 +770,8 @@ Public Class Рстанции
             For S = 0 To Табл_Рстанции.ColumnCount - 1
                 Табл_Рстанции.Item(S, НомерТРСК).Value = Табл_Рстанции.Item(S, НомерТРСК + 2).Value
                 Табл_Рстанции.Item(S, НомерТРСК + 1).Value = Табл_Рстанции.Item(S, НомерТРСК - 1).Value
+                Табл_Рстанции.Item(S, НомерТРСК).Style.BackColor = Табл_Рстанции.Item(S, НомерТРСК + 2).Style.BackColor
+                Табл_Рстанции.Item(S, НомерТРСК + 1).Style.BackColor = Табл_Рстанции.Item(S, НомерТРСК - 1).Style.BackColor
             Next
             Табл_Рстанции.Rows.Remove(Табл_Рстанции.Rows(НомерТРСК - 1))
             Табл_Рстанции.Rows.Remove(Табл_Рстанции.Rows(НомерТРСК + 1))
@@ -827,6 +829,8 @@ Public Class Рстанции
             For S = 0 To Табл_Рстанции.ColumnCount - 1
                 Табл_Рстанции.Item(S, НомерТРСК + 2).Value = Табл_Рстанции.Item(S, НомерТРСК).Value
                 Табл_Рстанции.Item(S, НомерТРСК + 1).Value = Табл_Рстанции.Item(S, НомерТРСК + 3).Value
+                Табл_Рстанции.Item(S, НомерТРСК + 2).Style.BackColor = Табл_Рстанции.Item(S, НомерТРСК).Style.BackColor
+                Табл_Рстанции.Item(S, НомерТРСК + 1).Style.BackColor = Табл_Рстанции.Item(S, НомерТРСК + 3).Style.BackColor
             Next
             Табл_Рстанции.Rows.Remove(Табл_Рстанции.Rows(НомерТРСК))
             Табл_Рстанции.Rows.Remove(Табл_Рстанции.Rows(НомерТРСК + 2))
