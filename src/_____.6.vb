@@ -432,18 +432,17 @@ Public Class Отчёт
 
                 ЗаписьВотчёт.ЗанятРаз = 0
 
-                Try
-                    Dim str As String
-                    For Each str In arrayfromfile
+                Dim str As String
+                For Each str In arrayfromfile
+                    Try
                         ' Fields are separated by exactly four spaces, in the order time, NS,
                         ' station, event. Anything after the fourth field is dropped. A line with
-                        ' fewer than four fields throws, and the catch below ends the load there,
-                        ' so later lines are not added.
+                        ' fewer than four fields throws, and the catch below skips that line.
                         If str <> "" Then Tabl_Ot4et.Rows.Add(Split(str, "    ")(0), Split(str, "    ")(1), Split(str, "    ")(2), Split(str, "    ")(3))
-                    Next
-                Catch ex As Exception
+                    Catch ex As Exception
 
-                End Try
+                    End Try
+                Next
 
             Else
                 Красное_табло.Text = "Отчёта на  " & Datta & vbNewLine & "не существует"
