@@ -156,6 +156,11 @@ Partial Public Class ФормА
     ''' </summary>
     Private Const SW_RESTORE As Integer = 9
     Public SoundMuteBehold As Boolean
+    ''' <summary>
+    ''' Pause of the station stepping, shown by the red pause button. Kept here because a button's
+    ''' Visible reads False while the window is hidden in the tray.
+    ''' </summary>
+    Dim Пауза As Boolean
 
 
 

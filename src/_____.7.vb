@@ -113,7 +113,7 @@ Partial Public Class ФормА
 
         If (LL < Integer.Parse(Настр.YrovenNetZvyka_CB.Text) Or RR < Integer.Parse(Настр.YrovenNetZvyka_CB.Text)) AndAlso (S4radioL > отчётов Or S4radioR > отчётов) Then
             Zv_lbl.Text = "00"
-            If Pause_grey_bttn.Visible = True Then
+            If Not Пауза Then
                 NextCh()
             End If
             StartControl()
@@ -151,7 +151,7 @@ Partial Public Class ФормА
                         TimerLR.Stop()
                         Рстанции.Табл_Рстанции("Fn", А).Value = Short.Parse(CStr(Рстанции.Табл_Рстанции("Fn", А).Value + 1))
                         ПриИзмененииКолваСработок(ВремяОтчёта, А, Рст, "Нет НЕСУЩЕЙ")  '=== или рисуем тип реохода ответа нажей станции  (*****)
-                        If Pause_grey_bttn.Visible = True Then
+                        If Not Пауза Then
                             NextCh()
                         End If
                         StartControl()
@@ -220,7 +220,7 @@ Partial Public Class ФормА
 
                     Рстанции.Табл_Рстанции("LL", А).Value = 0 : Рстанции.Табл_Рстанции("RR", А).Value = 0
                     S4звукЕсть = 0  ' и только когда        восстановление звука УЖЕ  прошло , а то тикали каждые 300 тиков
-                    If Pause_grey_bttn.Visible = True Then
+                    If Not Пауза Then
                         NextCh()
                     End If
                     ' Restarts the timer, since the failure paths stop it.

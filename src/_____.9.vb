@@ -150,8 +150,9 @@ Partial Public Class ФормА
     End Sub
     
     Private Sub Pause_bttn_Click(sender As Object, e As EventArgs) Handles Pause_grey_bttn.Click, Pause_red_bttn.Click
-        ' The visibility of the two buttons is the only pause state kept in this handler.
-        If Pause_grey_bttn.Visible Then
+        ' The two buttons show the state that Пауза keeps.
+        Пауза = Not Пауза
+        If Пауза Then
             Pause_grey_bttn.Visible = False
             Pause_red_bttn.Visible = True
         Else

@@ -412,9 +412,7 @@ Partial Public Class ФормА
         ' Each subfolder of "Пользователи" is one user. If that folder does not exist,
         ' GetDirectories throws.
         For Each dir As String In Directory.GetDirectories(Application.StartupPath & "\Пользователи\", "*")
-            ' GetFileNameWithoutExtension drops everything from the last dot, so a folder named
-            ' with a dot is listed only up to that dot.
-            UsName = IO.Path.GetFileNameWithoutExtension(dir)
+            UsName = IO.Path.GetFileName(dir)
             User_нисп.Items.Add(UsName)
         Next
     End Sub

@@ -378,11 +378,11 @@ Partial Public Class ФормА
                         DvizhokGrBehold.Top = ПолеЦифры                'запись значения в окно
                     ElseIf Связь.StartsWith("VolumeBehold_lbl.Text=") Then      'состояние значения подложки бегунка
                         ПолеБуквы = Split(Связь, "=")(1)           'берём второй элемент строки
-                        VolumeBehold_lbl.Text = ПолеБуквы                'отображение текущей громкости в подложке бегунка, числа
+                        VolumeBehold_lbl.Text = ПолеБуквы : DvizhokBehold.Value = ПолеБуквы                'отображение текущей громкости в подложке бегунка, числа
                     Else
                         DirectCast(WMPlayer, WMPLib.IWMPPlayer4).settings.volume = 100 ' установка громкости
                         If Связь.StartsWith("Pause_red") Then                    'состояние бегунка "красной мнемосигнализации" Pause_red_bttn.Visible=False
-                            Pause_red_bttn.Visible = ПолеПласт
+                            Pause_red_bttn.Visible = ПолеПласт : Пауза = ПолеПласт
                         ElseIf Связь.StartsWith("Pause_grey") Then              'состояние бегунка "серой мнемосигнализации" Pause_grey_bttn.Visible=False 
                             Pause_grey_bttn.Visible = ПолеПласт
                         ElseIf Связь.StartsWith("Автопрослушка_V") Then         'вторая строка      Автопрослушка_V.Checked=False 
