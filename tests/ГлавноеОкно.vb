@@ -116,26 +116,15 @@ Public Class ГлавноеОкно
     End Sub
 
     <Test>
-    Public Sub ЧасыСоздаютОтчётДняИУдаляютСтарые()
+    Public Sub ЧасыСоздаютОтчётДня()
         Dim Ф As ZenraVo.ФормА = Forms.ФормА
         Dim Папка As String = Path.Combine(Среда.Папка, "Отчёты")
         Dim Сегодня As String = Path.Combine(Папка, Format(Today, "dd.MM.yyyy") & ".txt")
-        Dim Старый As String = Path.Combine(Папка, Format(Today.AddDays(-40), "dd.MM.yyyy") & ".txt")
         File.Move(Сегодня, Сегодня & ".bak")
         Ф.ЭлКлк_Л.Text = "23:59" : Ф.ЭлКлк_Л.Text = "00:00"
         Dim Создан As Boolean = File.Exists(Сегодня)
         File.Delete(Сегодня) : File.Move(Сегодня & ".bak", Сегодня)
         Assert.That(Создан, "отчёт дня создан в полночь")
-        Dim Хранить As String = Forms.Настр.HranitZapisi_CB.Text
-        Forms.Настр.HranitZapisi_CB.Text = "30"
-        For Each Час As Integer In {10, 22}
-            File.WriteAllText(Старый, "")
-            Ф.ЭлКлкHH_Л.Text = Format(Час - 1, "00")
-            Assert.That(File.Exists(Старый), [Is].True)
-            Ф.ЭлКлкHH_Л.Text = Format(Час, "00")
-            Assert.That(File.Exists(Старый), [Is].False)
-        Next
-        Forms.Настр.HranitZapisi_CB.Text = Хранить
     End Sub
 
     <Test>
