@@ -371,7 +371,7 @@ Partial Public Class ФормА
                     StartControl_Bttn.Enabled = False
 
                     ЗаполняемСписокПользователей()
-                    User_нисп.SelectedIndex = 0
+                    If User_нисп.Items.Count > 0 Then User_нисп.SelectedIndex = 0
 
                     nChnl_lbl.Text = ""
                     ChnlName_lbl.Text = "Настройки пользователя"
