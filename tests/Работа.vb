@@ -243,13 +243,17 @@ End Class
 <TestFixture>
 Public Class Тюнер
     <Test>
-    Public Sub СледующийКаналПереключаетТюнер()
+    Public Sub СледующийИПредыдущийКаналПереключаютТюнер()
         Dim Ст As ZenraVo.Рстанции = Forms.Рстанции
         Ст.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
         Ст.Табл_Рстанции.CurrentCell = Ст.Табл_Рстанции.Item("Рстанция", 0)
         Среда.Нажать(Forms.ФормА, "NextCh_Bttn_Click")
         Assert.That(Forms.ФормА.nChnl_lbl.Text, [Is].EqualTo("2"))
         Assert.That(Forms.ФормА.ChnlName_lbl.Text, [Is].EqualTo("Радио_Два"))
+        Среда.Нажать(Forms.ФормА, "PrevCh_Bttn_Click")
+        Среда.Нажать(Forms.ФормА, "PrevCh_Bttn_Click")              ' с первой — на последнюю
+        Assert.That(Forms.ФормА.nChnl_lbl.Text, [Is].EqualTo("3"))
+        Assert.That(Forms.ФормА.ChnlName_lbl.Text, [Is].EqualTo("Радио_Три"))
     End Sub
 
     <Test>
@@ -300,10 +304,26 @@ Public Class Тюнер
     End Sub
 
     <Test>
-    Public Sub АвтопрослушкаВключаетсяИОтключается()
+    Public Sub АвтопрослушкаОбходитСтанцииИОтключается()
         Dim Ф As ZenraVo.ФормА = Forms.ФормА
+        Dim Тюнер As String = Path.Combine(Среда.Папка, "BeholdTV.txt")
+        Dim Было() As String = File.ReadAllLines(Тюнер)
+        File.WriteAllLines(Тюнер, {"list=FM", "70 65 OK Радио_Один", "60 60 OK Радио_Два", "60 70 OK Радио_Три"})
         Forms.Рстанции.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
         Forms.Настр.InDevice_LB.SelectedIndex = 0
+        Forms.Настр.OutDevice_LB.SelectedIndex = 0
+        Forms.Настр.ContrFn_V.Checked = False
+        Среда.Нажать(Ф, "Автопрослушка_кн_Click")
+        Assert.That(Ф.Автопрослушка_идёт, [Is].True)
+        Dim Каналы As String = ""
+        For Т As Integer = 1 To 6                        ' по два такта со звуком на станцию
+            Среда.Нажать(Ф, "TimerLR_Tick")
+            If Т Mod 2 = 0 Then Каналы &= Ф.nChnl_lbl.Text
+        Next
+        File.WriteAllLines(Тюнер, Было)
+        Assert.That(Каналы, [Is].EqualTo("231"))
+        Assert.That(Ф.Автопрослушка_идёт, [Is].False)
+        Assert.That(Ф.SoundOnOff_V.Checked, [Is].False)
         Среда.Нажать(Ф, "Автопрослушка_кн_Click")
         Assert.That(Ф.Автопрослушка_идёт, [Is].True)
         Среда.Нажать(Ф, "Автопрослушка_кн_Click")
