@@ -97,6 +97,7 @@ Partial Public Class ФормА
 
 #Region "                                                                                    Показ формы"
     Private Sub ФормА_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        If IsDisposed Then Exit Sub         ' Mono raises Shown even when the licence check closed the form in Load
         Focuss.Text = "    "
         Tablo1.Text = ""
         StartControl_Bttn.BringToFront()

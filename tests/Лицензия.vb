@@ -5,6 +5,7 @@ Public Class Лицензия
         Assert.That(Среда.ФормаПриСтарте.IsDisposed, "главное окно закрыто проверкой")
         Assert.That(ZenraVo.Меттл.VNKомli, [Is].EqualTo("НИ3я"))
         StringAssert.Contains("Программа ЗАКРЫТА", Среда.Отчёт())
+        StringAssert.DoesNotContain("Программа ОТКРЫТА", Среда.Отчёт())
     End Sub
 
     <Test>
