@@ -35,7 +35,7 @@ Module Запуск
 
     <STAThread>
     Function Main(ByVal Аргументы() As String) As Integer
-        Console.OutputEncoding = Text.Encoding.UTF8
+        Console.OutputEncoding = New Text.UTF8Encoding(False)
         Dim Прогон As New NUnitTestAssemblyRunner(New DefaultTestAssemblyBuilder())
         Прогон.Load(GetType(Запуск).Assembly, New Collections.Generic.Dictionary(Of String, Object) From {{"SynchronousEvents", True}, {"NumberOfTestWorkers", 0}})
         Dim Итог As ITestResult = Прогон.Run(New Слушатель(), If(Аргументы.Length = 0, TestFilter.Empty, TestFilter.FromXml(TNode.FromXml("<filter><class re='1'>" & Аргументы(0) & "</class></filter>"))))
