@@ -367,7 +367,9 @@ Public Class Регистрация
         Assert.That(CType(Среда.Элемент(Р, "СписокДисков_ЛБ"), ListBox).Items.Count, [Is].GreaterThan(0))
         CType(Среда.Элемент(Р, "СписокДисков_ЛБ"), ListBox).SelectedIndex = 0
         Среда.Элемент(Р, "ИмяПольз_ТБ").Text = "Иван"
-        Среда.Элемент(Р, "ЭлПочта_ТБ").Text = "ivan@localhost"
+        Assert.That(Среда.Элемент(Р, "ОтправитьЗапрос_Кн").Enabled, [Is].False)
+        Среда.Элемент(Р, "ЭлПочта_ТБ").Text = "ivan@mail.localhost"
+        Assert.That(Среда.Элемент(Р, "ОтправитьЗапрос_Кн").Enabled, [Is].True)
         Dim Было As Integer = Directory.GetFiles(Path.Combine(Среда.Папка, "mail"), "*", SearchOption.AllDirectories).Length
         Среда.Нажать(Р, "SendZaprosNaRegistr_Bttn_Click")
         StringAssert.Contains("OTПPAВЛЕHА", Среда.Элемент(Р, "Табло").Text)
