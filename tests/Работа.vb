@@ -9,12 +9,17 @@ Public Class Работа
     Public Sub НастройкиСохраняютсяИЧитаются()
         Настр.HranitZapisi_CB.Text = "10"
         Настр.СМС_С_Нисп.Text = "7"
+        Настр.Шрифт_кн.Font = New Font(Настр.Шрифт_кн.Font.FontFamily, 12)
         Среда.Нажать(Настр, "SaveObshNastr_Bttn_Click")
         Настр.HranitZapisi_CB.Text = "90"
         Настр.СМС_С_Нисп.Text = "0"
+        Настр.Шрифт_кн.Font = New Font(Настр.Шрифт_кн.Font.FontFamily, 8)
         Настр.ObnovitObshNastr_Bttn_Click(Nothing, EventArgs.Empty)
         Assert.That(Настр.HranitZapisi_CB.Text, [Is].EqualTo("10"))
         Assert.That(Настр.СМС_С_Нисп.Text, [Is].EqualTo("7"))
+        Assert.That(Forms.Рстанции.Табл_Рстанции.Columns("Рстанция").DefaultCellStyle.Font.Size, [Is].EqualTo(12))
+        Настр.Int_LR_CB.SelectedItem = "1.2"
+        Assert.That(Forms.ФормА.TimerLR.Interval, [Is].EqualTo(1200))
     End Sub
 
     <Test>
