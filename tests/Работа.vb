@@ -47,52 +47,6 @@ Public Class Работа
     End Sub
 
     <Test>
-    Public Sub КонтрольПишетНетЗвукаL()
-        Dim Ст As ZenraVo.Рстанции = Forms.Рстанции
-        Ст.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
-        Assert.That(Ст.Табл_Рстанции.RowCount, [Is].EqualTo(3))
-        Настр.ContrFn_V.Checked = False
-        Настр.OutDevice_LB.SelectedIndex = 0
-        For Р As Integer = 0 To 2          ' счётчики, как их обнуляет пуск контроля
-            For Each К As String In {"LL", "RR", "Fn"}
-                Ст.Табл_Рстанции.Item(К, Р).Value = "0"
-            Next
-        Next
-        Среда.Нажать(Forms.ФормА, "NightMode_кн_клк")                      ' пороги сработок
-        Ст.Табл_Рстанции.CurrentCell = Ст.Табл_Рстанции.Item("Рстанция", 1)   ' тюнер на канал 2: L = 0
-        For Т As Integer = 1 To 4
-            Среда.Нажать(Forms.ФормА, "TimerLR_Tick")
-        Next
-        StringAssert.Contains("Радио_Два    Нет ЗВУКА L", Среда.Отчёт())
-        Assert.That(Ст.Табл_Рстанции.Item("LL", 1).Value.ToString, [Is].Not.EqualTo("0"))
-    End Sub
-
-    <Test>
-    Public Sub ПускКонтроляНетНесущейОстанов()
-        Настр.ListName_TB.Text = "FM"
-        Настр.NastrFn()
-        Настр.FnHwndList_Lb.SelectedIndex = 0
-        Dim Ст As ZenraVo.Рстанции = Forms.Рстанции
-        Ст.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
-        Настр.ContrFn_V.Checked = True
-        Настр.Проверок_Fn_за_1_цикл_опроса_CB.Text = "1"
-        Настр.OutDevice_LB.SelectedIndex = 0
-        Ст.Табл_Рстанции.CurrentCell = Ст.Табл_Рстанции.Item("Рстанция", 2)   ' канал 3: звук есть, несущей нет
-        Forms.ФормА.StartControl_Bttn_Click(Nothing, EventArgs.Empty)
-        Assert.That(Forms.ФормА.TimerLR.Enabled, [Is].True)
-        For Т As Integer = 1 To 4
-            Среда.Нажать(Forms.ФормА, "TimerLR_Tick")
-        Next
-        Forms.ФормА.StopControl_Bttn_Click(Nothing, EventArgs.Empty)
-        Настр.ContrFn_V.Checked = False
-        StringAssert.Contains("НАЧАЛИ контроль", Среда.Отчёт())
-        StringAssert.Contains("Радио_Три    Нет НЕСУЩЕЙ 1 раз", Среда.Отчёт())
-        StringAssert.Contains("ОСТАНОВИЛИ контроль", Среда.Отчёт())
-        Assert.That(Ст.Табл_Рстанции.Item("Fn", 2).Value.ToString, [Is].EqualTo("1"))
-        Assert.That(Forms.ФормА.TimerLR.Enabled, [Is].False)
-    End Sub
-
-    <Test>
     Public Sub ПорогТишиныНаГлавномОкнеИВКонтроле()
         Dim Ст As ZenraVo.Рстанции = Forms.Рстанции
         Ст.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
@@ -230,18 +184,39 @@ Public Class Оповещения
     End Sub
 
     <Test>
-    Public Sub ТревогиКонтроляДоходятСМСиПисьмом()
+    Public Sub КонтрольОбходитСтанцииПишетОтчётИШлётОповещения()
+        Dim Ящик As String = Path.Combine(Среда.Папка, "MainSms.outbox.txt")
+        If File.Exists(Ящик) Then File.Delete(Ящик)
         ZenraVo.ТС.ОбновитьСМС()
         ZenraVo.ТС.ОбновитьEM()
         Настр.СМС_С_Нисп.Text = "0" : Настр.СМС_По_Нисп.Text = "24"
         Настр.EM_С_Нисп.Text = "0" : Настр.EM_По_Нисп.Text = "24"
+        Настр.смс1зв_нисп.Text = "1" : Настр.СработокЗВ_ДНЁМ_нисп.Text = "1" : Настр.СработокЗВ_НОЧЬЮ_нисп.Text = "1"
+        Настр.СМСнетЗВ_V.Checked = True : Настр.ЕМнетЗВ_V.Checked = True
+        Настр.ListName_TB.Text = "FM"
+        Настр.NastrFn()
+        Настр.FnHwndList_Lb.SelectedIndex = 0
+        Настр.ContrFn_V.Checked = True
+        Настр.Проверок_Fn_за_1_цикл_опроса_CB.Text = "1"
+        Настр.OutDevice_LB.SelectedIndex = 0
         Dim Было As Integer = Писем()
-        Dim Ф As ZenraVo.ФормА = Forms.ФормА
-        Ф.СМСзам = "Радио_Два(L3)" : Ф.СМСзамN = 1
-        Ф.EMзам = "Радио_Два(L3)" : Ф.EMзамN = 1
-        Ф.GetType().GetMethod("Send_СМСув", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ф, Nothing)
-        StringAssert.Contains("Нет звука 1: Радио_Два(L3)", File.ReadAllText(Path.Combine(Среда.Папка, "MainSms.outbox.txt")))
+        Dim Ст As ZenraVo.Рстанции = Forms.Рстанции
+        Ст.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
+        Ст.Табл_Рстанции.CurrentCell = Ст.Табл_Рстанции.Item("Рстанция", 0)
+        Forms.ФормА.StartControl_Bttn_Click(Nothing, EventArgs.Empty)
+        For Т As Integer = 1 To 40                          ' круг по трём станциям
+            Среда.Нажать(Forms.ФормА, "TimerLR_Tick")
+            If File.Exists(Ящик) Then Exit For
+        Next
+        Forms.ФормА.StopControl_Bttn_Click(Nothing, EventArgs.Empty)
+        Настр.ContrFn_V.Checked = False
+        For Each Строка As String In {"НАЧАЛИ контроль", "Радио_Два    Нет ЗВУКА L 1 раз", "Радио_Три    Нет НЕСУЩЕЙ 1 раз", "ОСТАНОВИЛИ контроль"}
+            StringAssert.Contains(Строка, Среда.Отчёт())
+        Next
+        Assert.That(Ст.Табл_Рстанции.Item("Fn", 2).Value.ToString, [Is].EqualTo("1"))
+        StringAssert.Contains("Нет звука 1: Радио_Два(L1)", File.ReadAllText(Ящик))
         Assert.That(Писем(), [Is].EqualTo(Было + 1))
+        Assert.That(Forms.ФормА.TimerLR.Enabled, [Is].False)
     End Sub
 End Class
 
