@@ -23,7 +23,7 @@ Public Class ГлавноеОкно
     End Sub
 
     Private Shared Sub Мышь(ByVal Окно As Object, ByVal Обработчик As String, ByVal Y As Integer)
-        Окно.GetType().GetMethod(Обработчик, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(Окно, {Nothing, New MouseEventArgs(MouseButtons.Left, 1, 5, Y, 0)})
+        Среда.Нажать(Окно, Обработчик, Nothing, New MouseEventArgs(MouseButtons.Left, 1, 5, Y, 0))
     End Sub
 
     ''' <summary>Пуск контроля кнопкой, с согласием работать без контроля несущей.</summary>

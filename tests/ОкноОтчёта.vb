@@ -18,7 +18,7 @@ Public Class ОкноОтчёта
 
     ''' <summary>Обработчик мыши окна, как его вызывает щелчок по элементу.</summary>
     Private Shared Sub Щёлкнуть(ByVal Обработчик As String, ByVal Элемент As Control)
-        О.GetType().GetMethod(Обработчик, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(О, {Элемент, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        Среда.Нажать(О, Обработчик, Элемент, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
     End Sub
 
     <OneTimeSetUp>

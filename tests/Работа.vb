@@ -27,7 +27,7 @@ Public Class Работа
         Dim Ф As ZenraVo.ФормА = Forms.ФормА
         Настр.РСсправа_тчк.Checked = True
         Настр.ОТЧЁТснизуРСт_тчк.Checked = True
-        Настр.GetType().GetMethod("ПРИЛИПАНИЕ_ОТЧЁТ_РСт_тчк_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Настр, {Настр.ОТЧЁТснизуРСт_тчк, EventArgs.Empty})
+        Среда.Нажать(Настр, "ПРИЛИПАНИЕ_ОТЧЁТ_РСт_тчк_Click", Настр.ОТЧЁТснизуРСт_тчк)
         Assert.That(Forms.Рстанции.Left, [Is].EqualTo(Ф.Left + Ф.Width))
         Assert.That(Forms.Рстанции.Top + Forms.Рстанции.Height, [Is].EqualTo(Ф.Top + Ф.Height))
         Assert.That(Forms.Отчёт.Location, [Is].EqualTo(New Point(Forms.Рстанции.Left, Forms.Рстанции.Bottom)))
@@ -101,7 +101,7 @@ Public Class Работа
         Assert.That(Настр.Tabl_СМС.Item("Получатель", 0).Style.BackColor, [Is].Not.EqualTo(Color.LightGoldenrodYellow))
         Настр.СброситьЦветаСМС()
         Assert.That(Настр.Tabl_СМС.Item("Получатель", 0).Style.BackColor, [Is].EqualTo(Color.LightGoldenrodYellow))
-        Настр.GetType().GetMethod("ClearTable_Bttn_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Настр, {Настр.ClearTableСМС_Bttn, EventArgs.Empty})
+        Среда.Нажать(Настр, "ClearTable_Bttn_Click", Настр.ClearTableСМС_Bttn)
         Assert.That(Настр.Tabl_СМС.Rows(0).IsNewRow)
         ZenraVo.ТС.ОбновитьСМС()
     End Sub

@@ -17,9 +17,9 @@ Public Class Среда
         Return If(File.Exists(Ф), File.ReadAllText(Ф), "")
     End Function
 
-    ''' <summary>Вызов закрытого обработчика окна, как его вызывает нажатие.</summary>
-    Public Shared Sub Нажать(ByVal Окно As Object, ByVal Обработчик As String)
-        Окно.GetType().GetMethod(Обработчик, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).Invoke(Окно, {Окно, EventArgs.Empty})
+    ''' <summary>Вызов закрытого обработчика окна, как его вызывает нажатие (или событие От с аргументами Е).</summary>
+    Public Shared Sub Нажать(ByVal Окно As Object, ByVal Обработчик As String, Optional ByVal От As Object = Nothing, Optional ByVal Е As EventArgs = Nothing)
+        Окно.GetType().GetMethod(Обработчик, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).Invoke(Окно, {If(От, Окно), If(Е, EventArgs.Empty)})
     End Sub
 
     ''' <summary>Закрытый элемент окна по имени.</summary>

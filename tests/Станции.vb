@@ -8,11 +8,11 @@ Public Class Станции
     ''' <summary>Щелчок по ячейке: она становится текущей, затем CellClick.</summary>
     Private Shared Sub Щёлкнуть(ByVal Колонка As String, ByVal Строка As Integer)
         Т.CurrentCell = Т.Item(Колонка, Строка)
-        Ст.GetType().GetMethod("Табл_Рстанции_CellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ст, {Т, New DataGridViewCellEventArgs(Т.Columns(Колонка).Index, Строка)})
+        Среда.Нажать(Ст, "Табл_Рстанции_CellClick", Т, New DataGridViewCellEventArgs(Т.Columns(Колонка).Index, Строка))
     End Sub
 
     Private Shared Sub Замок(ByVal Кнопка As String)
-        Ст.GetType().GetMethod("Ред_кн_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ст, {Среда.Элемент(Ст, Кнопка), EventArgs.Empty})
+        Среда.Нажать(Ст, "Ред_кн_Click", Среда.Элемент(Ст, Кнопка))
     End Sub
 
     <OneTimeSetUp>
@@ -74,9 +74,9 @@ Public Class Станции
     Public Sub ФлагиСтанцийПереключаютсяИСохраняются()
         Щёлкнуть("V_рс", 0)
         Щёлкнуть("Звук", 1)                                   ' зелёный -> выкл
-        Ст.GetType().GetMethod("Рстанции_HotKeys", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ст, {Ст, New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.D)})
+        Среда.Нажать(Ст, "Рстанции_HotKeys", Ст, New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.D))
         Щёлкнуть("V_SMS", 2)                                  ' колонка СМС видна в широком окне
-        Ст.GetType().GetMethod("Рстанции_HotKeys", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ст, {Ст, New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.D)})
+        Среда.Нажать(Ст, "Рстанции_HotKeys", Ст, New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.D))
         Среда.Нажать(Ст, "SaveNastrRst_Bttn_Click")
         Dim Строки() As String = File.ReadAllLines(Path.Combine(Среда.Польз, "Рстанции.ini"))
         StringAssert.StartsWith("Радио_Один•101,7•False•True•", Строки(0))
