@@ -32,6 +32,9 @@ Public Class Среда
         For Each П As String In {"Пользователи", "Отчёты", "Shiffts"}
             If Directory.Exists(Path.Combine(Папка, П)) Then Directory.Delete(Path.Combine(Папка, П), True)
         Next
+        For Each Ф As String In {"MainSms.account", "MainSms.outbox.txt"}   ' счёт шлюза СМС заводится заново, с полным балансом
+            File.Delete(Path.Combine(Папка, Ф))
+        Next
         Directory.CreateDirectory(Польз)
         File.WriteAllLines(Path.Combine(Папка, "Пользователи", "Пользователь.ini"), {"Пользователь=Пресет по умолчанию"})
         Файл(System.Windows.Forms.Application.ProductName & ".ini", "Top=0", "Left=0")
