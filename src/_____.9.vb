@@ -312,7 +312,7 @@ Partial Public Class ФормА
                 CurrRowN = 0
                 Рстанции.Табл_Рстанции.ClearSelection()
                 For i As Integer = 0 To Рстанции.Табл_Рстанции.RowCount - 1
-                    If Рстанции.Табл_Рстанции.Item("V_рс", i).Value = True Then
+                    If Рстанции.Табл_Рстанции.Item("V_рс", i).Value = True And Рстанции.Табл_Рстанции.Item("Вкл", i).Style.ForeColor <> Color.OrangeRed Then
                 
                         Dim Msg1225 As Integer = 1225
                         Dim MsgRet As Integer = SendMessageA(hBhWnd, WM_BHCMD, Msg1225, ChnlN)
@@ -329,9 +329,9 @@ Partial Public Class ФормА
                     End If
 
                     ChnlN += 1
-                    ' Stops control and raises the alarm only when ChnlN has grown past RowCount
-                    ' inside the wrap search.
-                    If ChnlN > Рстанции.Табл_Рстанции.RowCount Then
+                    ' Stops control and raises the alarm once the wrap search has passed every row
+                    ' without finding one to control.
+                    If ChnlN >= Рстанции.Табл_Рстанции.RowCount Then
                         StopControl()
                         Dim ДатаВремяОтчёта As String
                         ДатаВремяОтчёта = Format(Now.Hour, "00") + ":" + Format(Now.Minute, "00") + ":" + Format(Now.Second, "00")

@@ -128,6 +128,23 @@ Public Class ГлавноеОкно
     End Sub
 
     <Test>
+    Public Sub ВсеСтанцииВнеРасписанияПереборНеЗависает()
+        Dim Ф As ZenraVo.ФормА = Forms.ФормА
+        Пуск(Ф)
+        Dim Т As DataGridView = Forms.Рстанции.Табл_Рстанции
+        For Р As Integer = 0 To Т.RowCount - 1                 ' окно расписания — через час
+            Т.Item("Вкл", Р).Value = Format(Now.AddHours(1), "HH:00")
+            Т.Item("Откл", Р).Value = Format(Now.AddHours(2), "HH:00")
+        Next
+        Ф.ПровВремениВклОтклКонтроляРст(New Label())
+        For Тик As Integer = 1 To 4                          ' переход к следующей станции возвращается
+            Среда.Нажать(Ф, "TimerLR_Tick")
+        Next
+        Среда.Нажать(Ф, "StopControl_Bttn_Click")
+        StringAssert.Contains("ОСТАНОВИЛИ контроль (не проставлены птички", Среда.Отчёт())
+    End Sub
+
+    <Test>
     Public Sub ПаузаОстанавливаетПереборИВТрее()
         Dim Ф As ZenraVo.ФормА = Forms.ФормА
         Пуск(Ф)
