@@ -50,7 +50,7 @@ Module ТС
     ''' <summary>
     ''' Shows the gateway balance. The label stays "--" unless the request succeeds.
     ''' </summary>
-    Private Sub Баланс()
+    Public Sub Баланс()
         If Not IO.File.Exists(Application.StartupPath + "\MainSms.dll") Then
             InformDLLnotFound("Нет условий для работы с СМС-сервисом")
             Exit Sub
@@ -65,16 +65,16 @@ Module ТС
         Try
             If Bal.status = "success" Then
                 Настр.Баланс_Л.Text = Bal.balance.ToString
-                ' A balance strictly between 16 and 20 turns the label orange and sends an alert.
-                ' 17.5 triggers it, while 16 and 20 do not. СМСвручную is set only for the length
-                ' of the call, so ОтправитьСМС logs the sends as manual.
-                If Настр.СМСвосстЗВ_V.Checked AndAlso (Double.Parse(Настр.Баланс_Л.Text) > 16 And Double.Parse(Настр.Баланс_Л.Text) < 20) Then
-                    Настр.Баланс_Л.ForeColor = Color.Orange
-                    Настр.СМСвручную = True
-                    ОтправитьСМС("Ваш баланс на СМС-сервисе " & Настр.Баланс_Л.Text & " руб.")
-                    Настр.СМСвручную = False
-                End If
-                If Double.Parse(Настр.Баланс_Л.Text) <= 0 Then
+                ' With СМСбаланс_V ticked, a balance strictly between 16 and 20 turns the label
+                ' orange and sends the alert with its own text. 17.5 triggers it, while 16 and 20
+                ' do not. ОтправитьСМС calls Баланс again after each send: the orange label marks
+                ' the alert as sent, so it goes out once until ОбновитьСМС resets the colour.
+                If Настр.СМСбаланс_V.Checked AndAlso (Double.Parse(Настр.Баланс_Л.Text) > 16 And Double.Parse(Настр.Баланс_Л.Text) < 20) Then
+                    If Настр.Баланс_Л.ForeColor <> Color.Orange Then
+                        Настр.Баланс_Л.ForeColor = Color.Orange
+                        ОтправитьСМС("Ваш баланс на СМС-сервисе " & Настр.Баланс_Л.Text & " руб.")
+                    End If
+                ElseIf Double.Parse(Настр.Баланс_Л.Text) <= 0 Then
                     Настр.Табло_СМС_eeee.Text = "Необходимо пополнить баланс"
                     Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed
                     Настр.Баланс_Л.ForeColor = Color.OrangeRed
@@ -447,7 +447,7 @@ Module ТС
                         If Настр.Шлюз_тчк.Checked Then
                             ' As above, an exception from this send falls to the row's outer Catch
                             ' and the loop continues.
-                            responsemodem1 = ObjSMS.send(Настр.Проект_ТБ.Text, Рстанции.Табл_Рстанции.Item("Nтелефона", I).Value, ТекстДляВладельца)
+                            responsemodem1 = ObjSMS.send(Настр.Проект_ТБ.Text, Рстанции.Табл_Рстанции.Item("Nтелефона", I).Value, ТекстСообщ)
                             Try
                                 If responsemodem1.status = "success" Then
                                     Рстанции.Табл_Рстанции.Item("Nтелефона", I).Style.BackColor = Color.Green

@@ -69,6 +69,8 @@ Partial Public Class Настр
             "E-mail если нет Fn=" & ЕМнетFn_V.Checked, "E-mail если нет звука=" & ЕМнетЗВ_V.Checked,
             "E-mail о восстановлении Fn=" & ЕМвосстFn_V.Checked, "E-mail о восстановлении звука=" & ЕМвосстЗВ_V.Checked,
             "Шрифт колонки Р/ст Name=" & Шрифт_кн.Font.Name, "Шрифт колонки Р/ст Size=" & Шрифт_кн.Font.Size}
+        ' Итог показывает табло закладки, где нажали «Сохранить»: Fn — Tablo1, USB-модем — Tablo; на общей и автопрослушке табло нет.
+        Dim Табло As Label = If(sender Is SohranitObshNastr1_Bttn, Tablo1, If(sender Is СохрНастрUSBmodem_Кн, Tablo, New Label))
         Dim F As Byte = FreeFile()
         Try
             If Not Directory.Exists(Папка) Then Directory.CreateDirectory(Папка)
@@ -76,11 +78,11 @@ Partial Public Class Настр
             For Each Стр As String In Строки
                 PrintLine(F, Стр)
             Next
-            Tablo.Text = "Настройки сохранены"
-            Tablo.ForeColor = Color.LimeGreen
+            Табло.Text = "Настройки сохранены"
+            Табло.ForeColor = Color.LimeGreen
         Catch ex As Exception
-            Tablo.Text = "Ошибка сохранения настроек" & vbCrLf & ex.Message
-            Tablo.ForeColor = Color.OrangeRed
+            Табло.Text = "Ошибка сохранения настроек" & vbCrLf & ex.Message
+            Табло.ForeColor = Color.OrangeRed
         End Try
         FileClose(F)
         Focus_Out()
@@ -113,13 +115,13 @@ Partial Public Class Настр
         ФормА.YrovenNetZvyka_CB_SelectedIndexChanged()
     End Sub
 
-    Private Sub About_Bttn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles About_Bttn.Click
+    Private Sub About_Bttn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles About_Bttn.Click, Opisanie_Bttn.Click
         About.Show()
         About.BringToFront()
         Focus_Out()
     End Sub
 
-    Private Sub Фокус_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HranitZapisi_CB.SelectedIndexChanged, ОбщНастр.Click, Port_CB.SelectedIndexChanged, Potok_CB.SelectedIndexChanged
+    Private Sub Фокус_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HranitZapisi_CB.SelectedIndexChanged, ОбщНастр.Click, Port_CB.SelectedIndexChanged, Potok_CB.SelectedIndexChanged, Знаков_Л.Click, ЗнаковEm_Л.Click
         Focus_Out()
     End Sub
 
@@ -162,15 +164,35 @@ Partial Public Class Настр
     End Sub
 
     Private Sub ТекстСМС_ТБ_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ТекстСМС_ТБ.TextChanged
-        Знаков_Л.Text = ТекстСМС_ТБ.Text.Length.ToString
+        Знаков_Л.Text = Format(ТекстСМС_ТБ.Text.Length, "00") & "/70"
     End Sub
 
     Private Sub ТекстEM_ТБ_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ТекстEM_ТБ.TextChanged, ТемаEM_ТБ.TextChanged
         ЗнаковEm_Л.Text = (ТемаEM_ТБ.Text.Length + ТекстEM_ТБ.Text.Length).ToString
     End Sub
 
+    ''' <summary>Первый щелчок стирает серую подсказку поля, и набранный текст светлый, как на этом тёмном фоне.</summary>
+    Private Sub Подсказка_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ТекстСМС_ТБ.Click, ТемаEM_ТБ.Click, ТекстEM_ТБ.Click
+        Dim Поле As TextBox = sender
+        If Поле.ForeColor = Color.Gray Then
+            Поле.Text = ""
+            Поле.ForeColor = Color.LightGray
+        End If
+    End Sub
+
+    ''' <summary>Щелчок по птичке V засчитывается сразу (правка принимается), выделение снимается.</summary>
+    Private Sub Tabl_CellClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles Tabl_СМС.CellClick, Tabl_EM.CellClick
+        sender.CommitEdit(DataGridViewDataErrorContexts.Commit)
+        sender.ClearSelection()
+    End Sub
+
     Private Sub ОбновитьСМС_Кн_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ОбновитьСМС_Кн.Click
         ТС.ОбновитьСМС()
+        Focus_Out()
+    End Sub
+
+    Private Sub Баланс_Л_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Баланс_Л.Click
+        ТС.Баланс()
         Focus_Out()
     End Sub
 
@@ -312,7 +334,7 @@ Partial Public Class Настр
         Try
             If Not SMSport.IsOpen Then Throw New IOException("Порт " & Port_CB.Text & " не подключен")
             Отправлено = МодемКоманда("AT+CMGF=1" & vbCr, "OK") AndAlso МодемКоманда("AT+CSCS=""UCS2""" & vbCr, "OK") AndAlso
-                МодемКоманда("AT+CMGS=""" & UCS2(Nphone) & """" & vbCr, ">") AndAlso МодемКоманда(UCS2(Текст) & Chr(26), "OK")
+                МодемКоманда("AT+CMGS=""" & UCS2(Nphone) & """" & vbCr, ">") AndAlso МодемКоманда(UCS2(If(Transliter_V.Checked, Транслит(Текст), Текст)) & Chr(26), "OK")
             If Not Отправлено Then Табло_СМС_eeee.Text = "Модем не принял СМС на номер " & Nphone
         Catch ex As Exception
             Табло_СМС_eeee.Text = "Ошибка отправки СМС через модем" & vbNewLine & ex.Message
@@ -344,6 +366,24 @@ Partial Public Class Настр
             If Ответ.Contains(Ждать) Then Return True
         Loop
         Return False
+    End Function
+
+    ''' <summary>Русские буквы заменяются латинскими («Модем на связи» — «Modem na svyazi»), прочие знаки остаются.</summary>
+    Private Function Транслит(ByVal Текст As String) As String
+        Dim Рус() As String = Split("а б в г д е ё ж з и й к л м н о п р с т у ф х ц ч ш щ ъ ы ь э ю я")
+        Dim Лат() As String = Split("a b v g d e e zh z i y k l m n o p r s t u f h ts ch sh sch "" y ' e yu ya")
+        Dim Итог As New Text.StringBuilder
+        For Each Буква As Char In Текст
+            Dim Н As Integer = Array.IndexOf(Рус, Char.ToLower(Буква).ToString)
+            If Н < 0 Then
+                Итог.Append(Буква)
+            ElseIf Char.IsUpper(Буква) Then
+                Итог.Append(Char.ToUpper(Лат(Н)(0)) & Mid(Лат(Н), 2))
+            Else
+                Итог.Append(Лат(Н))
+            End If
+        Next
+        Return Итог.ToString
     End Function
 
     Private Function UCS2(ByVal Текст As String) As String

@@ -126,6 +126,7 @@ Public Class Модем
         If File.Exists(Ящик) Then File.Delete(Ящик)
         Н.Модем_тчк.Checked = True
         Н.Шлюз_тчк.Checked = False
+        Н.Transliter_V.Checked = False
         Н.ПаузаМеждуСМС_нисп.Text = "0"
         Среда.Нажать(Н, "RefreshPorts_bttn_Click")
         Assert.That(Н.Port_CB.Items.Contains("/dev/ttyUSB7"))
@@ -138,6 +139,9 @@ Public Class Модем
         Н.ТекстСМС_ТБ.Text = "Модем на связи"
         Среда.Нажать(Н, "ОтправитьСМС_Кн_Click")
         StringAssert.Contains("Модем на связи", File.ReadAllText(Ящик))
+        Н.Transliter_V.Checked = True                       ' транслит: получатель видит латиницу
+        Среда.Нажать(Н, "ОтправитьСМС_Кн_Click")
+        StringAssert.Contains("Modem na svyazi", File.ReadAllText(Ящик))
         Н.ClosePort_кн_Click(Nothing, EventArgs.Empty)
         Assert.That(Н.Port_CB.BackColor, [Is].EqualTo(Color.Red))
         Н.Модем_тчк.Checked = False
@@ -161,6 +165,32 @@ Public Class Оповещения
         Assert.That(Double.Parse(Настр.Баланс_Л.Text), [Is].GreaterThan(0))
         Assert.That(Настр.Tabl_СМС.Item("ОператорСС", 0).Value, [Is].EqualTo("МТС"))
         Assert.That(CDbl(Настр.Tabl_СМС.Item("Стоимость", 0).Value), [Is].EqualTo(1.5))
+    End Sub
+
+    <Test>
+    Public Sub ОповещениеОБалансеСвоимТекстомПоСвоейПтичке()
+        Dim Счёт As String = Path.Combine(Среда.Папка, "MainSms.account")
+        Dim Ящик As String = Path.Combine(Среда.Папка, "MainSms.outbox.txt")
+        ZenraVo.ТС.ОбновитьСМС()
+        Dim Было As String = File.ReadAllText(Счёт)
+        File.WriteAllText(Счёт, Text.RegularExpressions.Regex.Replace(Было, "balance=.*", "balance=18"))
+        File.Delete(Ящик)
+        Настр.ТекстСМС_ТБ.Text = "Текст из поля"
+        Настр.СМС_владельцам_V.Checked = False
+        Try
+            Настр.СМСбаланс_V.Checked = False : Настр.СМСвосстЗВ_V.Checked = True
+            ZenraVo.ТС.ОбновитьСМС()
+            Assert.That(File.Exists(Ящик), [Is].False)
+            Настр.СМСбаланс_V.Checked = True : Настр.СМСвосстЗВ_V.Checked = False
+            ZenraVo.ТС.ОбновитьСМС()
+            Dim Отправлено() As String = File.ReadAllLines(Ящик)
+            Assert.That(Отправлено, Has.Length.EqualTo(1))
+            StringAssert.EndsWith(vbTab & "89123456789" & vbTab & "Ваш баланс на СМС-сервисе 18 руб.", Отправлено(0))
+            Assert.That(Настр.Баланс_Л.ForeColor, [Is].EqualTo(Color.Orange))
+        Finally
+            Настр.СМСбаланс_V.Checked = False
+            File.WriteAllText(Счёт, Было)
+        End Try
     End Sub
 
     <Test>
@@ -192,7 +222,7 @@ Public Class Оповещения
         Настр.СМС_С_Нисп.Text = "0" : Настр.СМС_По_Нисп.Text = "24"
         Настр.EM_С_Нисп.Text = "0" : Настр.EM_По_Нисп.Text = "24"
         Настр.смс1зв_нисп.Text = "1" : Настр.СработокЗВ_ДНЁМ_нисп.Text = "1" : Настр.СработокЗВ_НОЧЬЮ_нисп.Text = "1"
-        Настр.СМСнетЗВ_V.Checked = True : Настр.ЕМнетЗВ_V.Checked = True
+        Настр.СМСнетЗВ_V.Checked = True : Настр.ЕМнетЗВ_V.Checked = True : Настр.СМС_владельцам_V.Checked = True
         Настр.ListName_TB.Text = "FM"
         Настр.NastrFn()
         Настр.FnHwndList_Lb.SelectedIndex = 0
@@ -215,6 +245,7 @@ Public Class Оповещения
         Next
         Assert.That(Ст.Табл_Рстанции.Item("Fn", 2).Value.ToString, [Is].EqualTo("1"))
         StringAssert.Contains("Нет звука 1: Радио_Два(L1)", File.ReadAllText(Ящик))
+        StringAssert.IsMatch("89120000002\t\d\d:\d\d Радио_Два: нет звука L 1 раз\r?\n", File.ReadAllText(Ящик))   ' владелец станции: её собственный текст
         Assert.That(Писем(), [Is].EqualTo(Было + 1))
         Assert.That(Forms.ФормА.TimerLR.Enabled, [Is].False)
     End Sub
