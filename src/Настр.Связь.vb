@@ -180,10 +180,16 @@ Partial Public Class Настр
         End If
     End Sub
 
-    ''' <summary>Щелчок по птичке V засчитывается сразу (правка принимается), выделение снимается.</summary>
+    ''' <summary>
+    ''' Щелчок по птичке V засчитывается сразу, выделение снимается. Птичка меняется уже после CellClick,
+    ''' поэтому правка принимается, когда щелчок обработан до конца.
+    ''' </summary>
     Private Sub Tabl_CellClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles Tabl_СМС.CellClick, Tabl_EM.CellClick
-        sender.CommitEdit(DataGridViewDataErrorContexts.Commit)
-        sender.ClearSelection()
+        Dim Табл As DataGridView = sender
+        BeginInvoke(New MethodInvoker(Sub()
+                                          Табл.CommitEdit(DataGridViewDataErrorContexts.Commit)
+                                          Табл.ClearSelection()
+                                      End Sub))
     End Sub
 
     Private Sub ОбновитьСМС_Кн_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ОбновитьСМС_Кн.Click

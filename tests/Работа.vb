@@ -194,6 +194,23 @@ Public Class Оповещения
     End Sub
 
     <Test>
+    Public Sub ПтичкаПолучателяЗасчитываетсяСразуПослеЩелчка()
+        ZenraVo.ТС.ОбновитьEM()
+        Dim Т As DataGridView = Настр.Tabl_EM
+        Т.CurrentCell = Т.Item("V_EM", 0)
+        Т.BeginEdit(False)
+        CType(Т.CurrentCell, DataGridViewCheckBoxCell).EditingCellFormattedValue = False   ' птичка снята щелчком
+        Среда.Нажать(Настр, "Tabl_CellClick", Т, New DataGridViewCellEventArgs(Т.CurrentCell.ColumnIndex, 0))
+        System.Windows.Forms.Application.DoEvents()
+        Dim Было As Integer = Писем()
+        Настр.Send_Em("Тема", "Текст")
+        Assert.That(Т.Item("V_EM", 0).Value, [Is].False)
+        Assert.That(Писем(), [Is].EqualTo(Было))
+        Assert.That(Т.SelectedCells.Count, [Is].EqualTo(0))
+        ZenraVo.ТС.ОбновитьEM()
+    End Sub
+
+    <Test>
     Public Sub СохранениеСМСиEmailЧитаетсяОбратно()
         ZenraVo.ТС.ОбновитьСМС()
         ZenraVo.ТС.СохрНастрСМС()
