@@ -47,7 +47,9 @@ Module ЗаписьВотчёт
                     PLRs.Play_BG_тише("SOUNDs", "Cria")
 
                     ЗанятРаз = 0
+                    Exit Do     ' ReportMsg keeps the lines; the next write tries them again
                 End If
+                Threading.Thread.Sleep(100)
                 Continue Do
             End Try
             Exit Do

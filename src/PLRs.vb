@@ -68,10 +68,9 @@ Public Class PLRs
     Public Sub Play_BG_тише(ByVal Папка As String, ByVal SoundName As String)
         Dim filename As String = (Application.StartupPath & "\" & Папка & "\" & SoundName & ".wav")
         If File.Exists(filename) = True Then
-            ' This shares WMP_F with PlaySoundF, so either call replaces whatever clip the other
-            ' one started.
-            WMP_F.URL = filename
-            WMP_F.Ctlcontrols.play()
+            ' Background clips have their own player, so PlaySoundF does not cut them off.
+            WMP_1.URL = filename
+            WMP_1.Ctlcontrols.play()
         Else
             ЗаписьВотчёт.ЗаписатьВотчёт(Format(Now.Hour, "00") & ":" & Format(Now.Minute, "00") & ":" & Format(Now.Second, "00") _
                          & "            Файл " & SoundName & ".wav не может быть воспроизведён, т.к. его нет.")

@@ -215,9 +215,9 @@ Partial Public Class Настр
             NastrFn_Bttn.ForeColor = Color.FromKnownColor(KnownColor.Control)
             PLRs.PlaySound2("Pock", "Wait")
         End If
-        ' This runs after either branch above. When nothing was added, it replaces whichever
-        ' message was set there with this generic one and plays a second sound.
-        If FnHwndList_Lb.Items.Count = 0 Then
+        ' This runs after either branch above. When the window was not found and nothing was added,
+        ' it repeats that branch's message; a found window keeps its own message.
+        If FnHwndList_Lb.Items.Count = 0 And H <= 0 Then
             Tablo1.Text = "Настроить определение" & vbCrLf & "наличия в эфире несущей частоты" & vbCrLf & "НЕ УДАЛОСЬ!" & vbCrLf & vbCrLf & _
                           "Для контроля Fn должно быть открыто" & vbCrLf & "(или открыто и свёрнуто)" & vbCrLf & "окно настроек Behold на закладке " & _
                           " """ & "FM радио" & """."
@@ -227,7 +227,7 @@ Partial Public Class Настр
             NastrFn_Bttn.Text = "Настроить контроль Fn"
             NastrFn_Bttn.ForeColor = Color.FromKnownColor(KnownColor.Control)
             PLRs.PlaySound2("Pock", "Wait")
-        Else
+        ElseIf FnHwndList_Lb.Items.Count > 0 Then
             ' The last found handle becomes the one TestFn reads.
             FnHwndList_Lb.SelectedIndex = FnHwndList_Lb.Items.Count - 1
             Tablo1.Text = "Контроль несущей настроен"
@@ -524,12 +524,12 @@ Partial Public Class Настр
     End Sub
 
     ''' <summary>
-    ''' The text is in seconds and is converted to milliseconds, e.g. "0.5" becomes "0,5", then 0.5,
-    ''' then 500 ms. This assumes a culture whose decimal separator is a comma. A result of 0 is
-    ''' rejected by Timer.Interval.
+    ''' The text is in seconds and is converted to milliseconds, e.g. "0,5" becomes "0.5", then 0.5,
+    ''' then 500 ms. A point or a comma is the decimal separator, whatever the culture. A result of
+    ''' 0 is rejected by Timer.Interval.
     ''' </summary>
     Private Sub Int_LR_CB_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Int_LR_CB.SelectedIndexChanged
-        ФормА.TimerLR.Interval = Double.Parse(Replace(Int_LR_CB.Text, ".", ",")) * 1000
+        ФормА.TimerLR.Interval = Double.Parse(Replace(Int_LR_CB.Text, ",", "."), Globalization.CultureInfo.InvariantCulture) * 1000
         ПодсчётИнтервалаИзмерУровнейLR()
     End Sub
     Private Sub Отчётов_CB_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Отчётов_CB.SelectedIndexChanged

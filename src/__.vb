@@ -743,10 +743,10 @@ Module ТС
             FileOpen(filenum, filena, OpenMode.Input)
             While Not EOF(filenum)
                 lineread = LineInput(filenum)
-                ' Only the text between the first and second "=" is kept, so "Ключ проекта=ab=cd"
-                ' yields "ab". lines(1) is read only after a prefix match, which guarantees that
-                ' an "=" is present.
-                lines = lineread.Split("=")
+                ' Everything after the first "=" is the value, so "Ключ проекта=ab=cd" yields
+                ' "ab=cd". lines(1) is read only after a prefix match, which guarantees that an "="
+                ' is present.
+                lines = lineread.Split(New Char() {"="c}, 2)
                 ' The two prefixes do not overlap, so each line sets at most one field.
                 If lineread.StartsWith("Проект=") Then Настр.Проект_ТБ.Text = lines(1)
                 If lineread.StartsWith("Ключ проекта=") Then Настр.КлючПроекта_ТБ.Text = lines(1)
@@ -776,8 +776,8 @@ Module ТС
             FileOpen(filenum, filena, OpenMode.Input)
             While Not EOF(filenum)
                 lineread = LineInput(filenum)
-                ' The same first-"=" split applies to every mail value, including the password.
-                lines = lineread.Split("=")
+                ' The same split at the first "=" applies to every mail value, including the password.
+                lines = lineread.Split(New Char() {"="c}, 2)
                 If lineread.StartsWith("Порт=") Then Настр.Порт.Text = lines(1)
                 If lineread.StartsWith("ИмяСервера=") Then Настр.ИмяСервера.Text = lines(1)
                 If lineread.StartsWith("ИмяУчЗаписи=") Then Настр.ИмяУчЗаписи.Text = lines(1)

@@ -16,11 +16,12 @@ Partial Public Class ФормА
 #Region "Цикл. проверка ПРМ | не ПРМ по расписанию"
 
     ''' <summary>
-    ''' Any exception ends the pass for the remaining rows without any message.
+    ''' A row whose times do not parse is skipped without any message; the pass goes on with the
+    ''' remaining rows.
     ''' </summary>
     Public Sub ПровВремениВклОтклКонтроляРст(ByVal sender As Object)
-        Try
-            For iii As Integer = 0 To Рстанции.Табл_Рстанции.Rows.Count - 1
+        For iii As Integer = 0 To Рстанции.Табл_Рстанции.Rows.Count - 1
+            Try
 
                 ' Only the button passes a sender with this text. Timer calls skip the highlight
                 ' and the beeps. Refresh makes the row's highlight show while that row is being
@@ -128,9 +129,9 @@ Partial Public Class ФормА
                     Рстанции.Табл_Рстанции.Refresh()
                 End If
 
-            Next
-        Catch ex As Exception
-        End Try
+            Catch ex As Exception
+            End Try
+        Next
     End Sub
 
 #End Region '//<><><><> Цикл. проверка ПРМ | не ПРМ по расписанию
@@ -207,6 +208,9 @@ Partial Public Class ФормА
             ' again.
             SoundOnOff_V.Checked = True
         Catch ex As Exception
+            ' The devices opened before the failure are released.
+            If waveOut IsNot Nothing Then waveOut.Dispose()
+            If sourceStream IsNot Nothing Then sourceStream.Dispose()
             ChnlName_lbl.Text = "Ошибка переключения"
             ChnlName_lbl.ForeColor = Color.OrangeRed
         End Try

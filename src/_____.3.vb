@@ -135,11 +135,10 @@ Partial Public Class Настр
                 NAudio.Wave.WaveOut.GetCapabilities(waveOutDevice)
             waveOutDevice += 1
         End While
-        ' Endpoints of all flows are listed, not only playback, so an input endpoint whose text
-        ' contains a wave-out product name is added too.
+        ' Only playback endpoints are listed.
         Dim enumerator As New NAudio.CoreAudioApi.MMDeviceEnumerator
         Dim TTT As NAudio.CoreAudioApi.MMDeviceCollection =
-            enumerator.EnumerateAudioEndPoints(NAudio.CoreAudioApi.DataFlow.All,
+            enumerator.EnumerateAudioEndPoints(NAudio.CoreAudioApi.DataFlow.Render,
                                                NAudio.CoreAudioApi.DeviceState.Active)
         OutDevice_LB.Items.Clear()
         OutDevice_LB.SelectedItems.Clear()
@@ -163,7 +162,7 @@ Partial Public Class Настр
     Private Sub УстрваIN(Устрво As String)
         Dim enumerator As New NAudio.CoreAudioApi.MMDeviceEnumerator
         Dim InputDevices As NAudio.CoreAudioApi.MMDeviceCollection =
-            enumerator.EnumerateAudioEndPoints(NAudio.CoreAudioApi.DataFlow.All,
+            enumerator.EnumerateAudioEndPoints(NAudio.CoreAudioApi.DataFlow.Capture,
                                                NAudio.CoreAudioApi.DeviceState.Active)
         Dim Совместимые As String
         For i = 0 To InputDevices.Count - 1
@@ -178,7 +177,7 @@ Partial Public Class Настр
     Private Sub УстрваOUT(Устрво As String)
         Dim enumerator As New NAudio.CoreAudioApi.MMDeviceEnumerator
         Dim OutputDevices As NAudio.CoreAudioApi.MMDeviceCollection =
-            enumerator.EnumerateAudioEndPoints(NAudio.CoreAudioApi.DataFlow.All,
+            enumerator.EnumerateAudioEndPoints(NAudio.CoreAudioApi.DataFlow.Render,
                                                NAudio.CoreAudioApi.DeviceState.Active)
         Dim Совместимые As String
         For i = 0 To OutputDevices.Count - 1

@@ -26,8 +26,8 @@ Partial Public Class Настр
         ' These are the defaults the font step falls back to when the file has no font keys:
         ' Arial, size 10.
         Dim Шрифт_имя As String = "Arial"
-        ' The string literal is converted to Single when assigned.
-        Dim Шрифт_размер As Single = "10"
+        ' Kept as text; it is converted to Single when the font is built, inside that step's Try.
+        Dim Шрифт_размер As String = "10"
         Dim есть_ли_шрифт As Boolean = False
 
         Dim ПолеНаст As String
@@ -50,11 +50,11 @@ Partial Public Class Настр
             ' Trim only removes spaces at the ends of the line. A line written as "Top = 5" still
             ' fails to match the key "Top=".
             Str = Trim(Str)
-            ' Each key below includes its "=", so Mas(1) always exists for a matched line. Only
-            ' the text up to the next "=" is kept, so a value must not contain "=". The "=" also
+            ' Each key below includes its "=", so Mas(1) always exists for a matched line. The
+            ' value is everything after the first "=", so it may contain "=". The "=" also
             ' stops one key from matching a longer key that starts the same way. For example,
             ' "ОТЧЁТсверху=" never matches a line that starts with "ОТЧЁТсверхуРСт=".
-            Mas = Str.Split(New [Char]() {"="})
+            Mas = Str.Split(New [Char]() {"="}, 2)
 
             ' Blank lines are skipped.
             If Str = "" Then

@@ -4,13 +4,13 @@ Partial Public Class Настр
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' The dot is swapped for a comma before parsing, so a comma is taken as the decimal separator.
+    ''' A comma is swapped for a point and parsed in the invariant culture, so both are decimal separators.
     ''' For example, "0.5" and "10" give "5 с". Any text that fails to parse shows "????" instead of
     ''' raising.
     ''' </summary>
     Private Sub ПодсчётИнтервалаИзмерУровнейLR()
         Try
-            ИнтИзмерУр_ТБ.Text = (Double.Parse(Replace(Int_LR_CB.Text, ".", ",")) * Double.Parse(Отчётов_CB.Text)).ToString + " с"
+            ИнтИзмерУр_ТБ.Text = (Double.Parse(Replace(Int_LR_CB.Text, ",", "."), Globalization.CultureInfo.InvariantCulture) * Double.Parse(Отчётов_CB.Text)).ToString + " с"
         Catch ex As Exception
             ИнтИзмерУр_ТБ.Text = "????"
         End Try
@@ -69,11 +69,12 @@ Partial Public Class Настр
     End Sub
 
     ''' <summary>
-    ''' The text must be a whole number from 0 to 255. Anything else, including empty text, makes
-    ''' Convert.ToByte throw here.
+    ''' Only a whole number from 0 to 255 is taken. Anything else, including empty text while it
+    ''' is being typed, keeps the previous count.
     ''' </summary>
     Private Sub Проверок_Fn_за_1_цикл_опроса_CB_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Проверок_Fn_за_1_цикл_опроса_CB.TextChanged
-        ФормА.Max_Тиков_Fn = Convert.ToByte(Проверок_Fn_за_1_цикл_опроса_CB.Text)
+        Dim Проверок As Byte
+        If Byte.TryParse(Проверок_Fn_за_1_цикл_опроса_CB.Text, Проверок) Then ФормА.Max_Тиков_Fn = Проверок
     End Sub
 
     Private Sub Автопрослушка_на_каждой_нисп_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Автопрослушка_на_каждой_нисп.TextChanged
@@ -99,7 +100,7 @@ Partial Public Class Настр
             If Движок_гр.Top < Лунка.Top Then Движок_гр.Top = Лунка.Top
             If Движок_гр.Top + Движок_гр.Height > Лунка.Top + Лунка.Height Then Движок_гр.Top = Лунка.Top + Лунка.Height - Движок_гр.Height
 
-            Громкость = Лунка.Height - Движок_гр.Top - Движок_гр.Height
+            Громкость = Лунка.Top + Лунка.Height - Движок_гр.Top - Движок_гр.Height
             Громкость_lbl.Text = Format(Громкость, "00")
             ' Only the label is capped at two digits. The players still get 100.
             If Громкость > 99 Then Громкость_lbl.Text = 99

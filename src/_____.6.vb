@@ -331,7 +331,7 @@ Public Class Отчёт
             While Not EOF(ini_Num)
                 поиск = LineInput(ini_Num)
                 сплит = поиск
-                setting = сплит.Split("=")
+                setting = сплит.Split(New Char() {"="c}, 2)
 
                 If поиск.StartsWith("ТаблОтчётов Top=") Then
                     Me.Top = setting(1)
@@ -813,6 +813,7 @@ Public Class Отчёт
         j = 0
         EmptyString = True
         For i = 0 To Tabl_Ot4et.RowCount - 1
+            If i >= Tabl_Ot4et.RowCount Then Exit For     ' the bound was taken before rows were removed
 
             EmptyString = True
             For j = 0 To Tabl_Ot4et.ColumnCount - 1

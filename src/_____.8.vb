@@ -18,10 +18,11 @@ Partial Public Class ФормА
         ' 0 to 255. Fn_k1 and Fn_k2 are matched against LL and RR; smsFn_k1 and smsFn_k2 are
         ' matched against Fn.
         Fn_k1 = Byte.Parse(Настр.смс1зв_нисп.Text) : Fn_k2 = Byte.Parse(Настр.смс2зв_нисп.Text) : smsFn_k1 = Byte.Parse(Настр.смс1Fn_нисп.Text) : smsFn_k2 = Byte.Parse(Настр.смс2Fn_нисп.Text)
-        ' Empty LL and RR cells become 0 so the comparisons and Short.Parse calls below see a
-        ' number. Fn gets no such default.
+        ' Empty LL, RR and Fn cells become 0 so the comparisons and Short.Parse calls below see a
+        ' number.
         If Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = Nothing Then Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = 0
         If Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = Nothing Then Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = 0
+        If Рстанции.Табл_Рстанции.Item("Fn", CurRowNo).Value = Nothing Then Рстанции.Табл_Рстанции.Item("Fn", CurRowNo).Value = 0
         If Сообщ.Contains("ВОССТАНОВЛЕН") Then
             ' The order is: loud tune and wait, then the station name and wait, then the message
             ' in the background.
@@ -59,20 +60,19 @@ Partial Public Class ФормА
             Catch ex As Exception
             End Try
             Try
-                ' Unlike the LL block, an RR count below threshold ends the call here, so the Fn
-                ' check and the full alarm below do not run for this call.
+                ' Unlike the LL block, an RR count below threshold ends the call here, unless LL or
+                ' Fn has reached its threshold: then the Fn check and the full alarm below run.
                 If Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value.ToString <> "0" And Short.Parse(Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value.ToString) < КсрабЗВ Then
                     If Настр.PicPredv_V.Checked = True And Рстанции.Табл_Рстанции.Item("Звук", CurRowNo).Style.BackColor = Color.LimeGreen Then PLRs.Play_BG_тише("SOUNDs", "Pic")
                     Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Style.ForeColor = Color.DarkGray
                     If Настр.PicPredv_V.Checked = True Then
                         Tablo1.ForeColor = Color.DarkOrange : Tablo1.Text = Split(TimeString, ":")(0) & ":" & Split(TimeString, ":")(1) & "  " & Рст & vbNewLine & Сообщ : Tablo1.Enabled = True : Tablo1.Visible = True : Tablo1.BringToFront()
                     End If
-                    Exit Sub
+                    If Short.Parse(Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value.ToString) < КсрабЗВ And Short.Parse(Рстанции.Табл_Рстанции.Item("Fn", CurRowNo).Value.ToString) < КсрабFn Then Exit Sub
                 End If
             Catch ex As Exception
             End Try
-            ' This is outside any Try, so Fn must hold a number here or the exception leaves this
-            ' method.
+            ' This is outside any Try; Fn holds a number, as an empty cell was set to 0 above.
             If Рстанции.Табл_Рстанции.Item("Fn", CurRowNo).Value <> "0" And Short.Parse(Рстанции.Табл_Рстанции.Item("Fn", CurRowNo).Value) < КсрабFn Then
                 If Настр.PicPredv_V.Checked = True And Рстанции.Табл_Рстанции.Item("Звук", CurRowNo).Style.BackColor = Color.LimeGreen Then PLRs.Play_BG_тише("SOUNDs", "Pic")
                 ВремяОтчёта = Format(Now.Hour, "00") & ":" & Format(Now.Minute, "00") & ":" & Format(Now.Second, "00")

@@ -106,7 +106,7 @@ Partial Public Class ФормА
         LR_S4_Zakr_L_PB.Height = 100
         LR_S4_Zakr_R_PB.Height = 100
         LR_S4_Zakr_Fn_PB.Height = 100
-        ' The user field is hidden and disabled while control runs. StopControl enables it again.
+        ' The user field is hidden and disabled while control runs. StopControl shows and enables it again.
         Top_lbl.Text = " " & User_нисп.Text
         User_нисп.Hide()
         User_нисп.Enabled = False
@@ -146,6 +146,7 @@ Partial Public Class ФормА
         TimerInd.Start()
         Fn_Lbl.Text = "00"
         User_нисп.Enabled = True
+        User_нисп.Show()
         Рстанции.Отключить_режим_Автопрослушки()
     End Sub
     
@@ -315,7 +316,7 @@ Partial Public Class ФормА
                     If Рстанции.Табл_Рстанции.Item("V_рс", i).Value = True And Рстанции.Табл_Рстанции.Item("Вкл", i).Style.ForeColor <> Color.OrangeRed Then
                 
                         Dim Msg1225 As Integer = 1225
-                        Dim MsgRet As Integer = SendMessageA(hBhWnd, WM_BHCMD, Msg1225, ChnlN)
+                        Dim MsgRet As Integer = SendMessageA(hBhWnd, WM_BHCMD, Msg1225, ChnlN + 1)   ' the tuner counts channels from 1
                         CurrRowN = ChnlN
                         Рстанции.Табл_Рстанции.CurrentCell = Рстанции.Табл_Рстанции.Item("Рстанция", ChnlN)
                         Рстанции.Табл_Рстанции.ClearSelection()
@@ -482,8 +483,8 @@ Partial Public Class ФормА
         Else
             Настр.Top = Int16.Parse(Настр.NastrTop_Lbl.Text)
             Настр.Left = Int16.Parse(Настр.NastrLeft_Lbl.Text)
-            If Me.Top < 0 Then Me.Top = 0
-            If Me.Left < 0 Then Me.Left = 0
+            If Настр.Top < 0 Then Настр.Top = 0
+            If Настр.Left < 0 Then Настр.Left = 0
             Настр.Show()
             Настр.Visible = True
             Настр.WindowState = FormWindowState.Normal

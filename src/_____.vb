@@ -63,7 +63,7 @@ Partial Public Class Настр
     ''' Call with GW_CHILD to get the first child, then repeat with GW_HWNDNEXT on each result until
     ''' IntPtr.Zero to walk all children of one window.
     ''' </summary>
-    Public Declare Function GetWindow Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal cmd As Long) As IntPtr
+    Public Declare Function GetWindow Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal cmd As UInteger) As IntPtr
     Const GW_CHILD = 5
     Const GW_HWNDNEXT = 2
     Const HTCAPTION = 2 ' Часть окна, внутрь которой будет переброшен курсор

@@ -358,7 +358,7 @@ Partial Public Class ФормА
 
                 MsgBox("Папки пользователя    " & User_нисп.Text & vbCrLf & "не существует." & vbCrLf & vbCrLf & "Возможно, папка этого пользователя уже была удалена вручную.")
                 ЗаполняемСписокПользователей()
-                User_нисп.SelectedIndex = 0
+                If User_нисп.Items.Count > 0 Then User_нисп.SelectedIndex = 0
 
             Else
 
@@ -395,7 +395,7 @@ Partial Public Class ФормА
 
                     MsgBox("Настройки пользователя    " & СтарыйПользователь & vbCrLf & "удалить НЕ удалось." & vbCrLf & vbCrLf & "Возможно, папка этого пользователя недоступна, т.к." & vbCrLf & "её файл(ы) в данный момент используется какой-либо программой." & vbCrLf & vbCrLf & ex.Message)
                     ЗаполняемСписокПользователей()
-                    User_нисп.SelectedIndex = 0
+                    If User_нисп.Items.Count > 0 Then User_нисп.SelectedIndex = 0
                 End Try
 
             End If

@@ -128,7 +128,7 @@ Public Class Рстанции
     Private Sub TOP_age_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TOP_age.MouseMove
 
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            Me.Height = Me.Height - e.Y - BarY
+            Me.Height = Me.Height - (e.Y - BarY)
             ' Top is set after Height, so it uses the height already limited by MinimumSize and
             ' MaximumSize (84 to 1200), keeping the bottom edge at NIZ.
             Me.Top = NIZ - Me.Height
@@ -366,8 +366,8 @@ Public Class Рстанции
         FileClose(2)
     End Sub
     ''' <summary>
-    ''' Rebuilds the grid from Рстанции.ini. Without the file, the method returns before Rows.Clear
-    ''' and the grid keeps its rows.
+    ''' Rebuilds the grid from Рстанции.ini. Without the file, or when it cannot be opened, the
+    ''' method returns before Rows.Clear and the grid keeps its rows.
     ''' </summary>
     Sub ЗаполнитьСписокРстанций()
         Dim parts As String = ""
@@ -377,7 +377,6 @@ Public Class Рстанции
             MsgBox("Файла настроек радиостанций" + vbCrLf + parts + vbCrLf + "не существует.", , Application.ProductName)
             Exit Sub
         End If
-        Табл_Рстанции.Rows.Clear()
         ' bytIndex is a Byte, so the 257th line (index 256) throws on conversion and ends the
         ' loading the same way as a bad line.
         Dim bytIndex As Byte
@@ -386,7 +385,9 @@ Public Class Рстанции
             FileClose(fn) : FileOpen(fn, parts, OpenMode.Input)
         Catch ex As Exception
             MsgBox((parts + vbCrLf) + ex.Message)
+            Exit Sub
         End Try
+        Табл_Рстанции.Rows.Clear()
         ' Any bad line ends the reading. A blank line, a line with fewer than nine fields, or a
         ' value Boolean.Parse rejects throws. The Catch then closes the file, and the row already
         ' added stays in the grid partly filled.
@@ -618,6 +619,7 @@ Public Class Рстанции
         boolTablas = True
         Dim C As Integer
         For C = 0 To Табл_Рстанции.RowCount - 1
+            If C >= Табл_Рстанции.RowCount Then Exit For     ' the bound was taken before rows were removed
             boolTablas = True
             For S = 0 To Табл_Рстанции.ColumnCount - 1
                 If Trim(Табл_Рстанции.Item(S, C).Value) = "" Then boolTablas = True Else boolTablas = False : Exit For
@@ -1015,8 +1017,8 @@ Public Class Рстанции
         '------------------------------------------------------------
     End Sub
     ''' <summary>
-    ''' Int_LR_CB holds seconds. "." is turned into "," before Double.Parse in the current culture,
-    ''' so "1.5" gives 1500 ms under a comma-decimal culture. Byte.Parse limits the report count to
+    ''' Int_LR_CB holds seconds. "," is turned into "." before Double.Parse in the invariant culture,
+    ''' so "1.5" and "1,5" give 1500 ms under any culture. Byte.Parse limits the report count to
     ''' 0..255.
     ''' </summary>
     Public Sub Отключить_режим_Автопрослушки()
@@ -1025,7 +1027,7 @@ Public Class Рстанции
         ФормА.ChnlName_lbl.ForeColor = Color.LimeGreen
 
         ФормА.Автопрослушка_кн.ForeColor = Color.FromName("Control")
-        ФормА.TimerLR.Interval = Double.Parse(Replace(Настр.Int_LR_CB.Text, ".", ",")) * 1000
+        ФормА.TimerLR.Interval = Double.Parse(Replace(Настр.Int_LR_CB.Text, ",", "."), Globalization.CultureInfo.InvariantCulture) * 1000
         ФормА.отчётов = Byte.Parse(Настр.Отчётов_CB.Text)
         ФормА.ВЫКЛючить_громкость()
 

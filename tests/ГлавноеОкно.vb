@@ -5,17 +5,15 @@
 ''' </summary>
 <TestFixture>
 Public Class ГлавноеОкно
-    ''' <summary>Ответ на следующее окно сообщения программы нажатием его кнопки.</summary>
+    ''' <summary>Ответ на следующее окно сообщения программы с этой кнопкой нажатием её.</summary>
     Private Shared Sub Ответить(ByVal Кнопка As String)
         Dim Т As New Timer With {.Interval = 100}
         AddHandler Т.Tick, Sub()
                                For Each Ф As Form In System.Windows.Forms.Application.OpenForms
                                    If Ф.Modal Then
-                                       Т.Stop()
                                        For Each К As Control In Ф.Controls
-                                           If TypeOf К Is Button AndAlso К.Text.Replace("&", "") = Кнопка Then CType(К, Button).PerformClick()
+                                           If TypeOf К Is Button AndAlso К.Text.Replace("&", "") = Кнопка Then Т.Stop() : CType(К, Button).PerformClick() : Exit Sub
                                        Next
-                                       Exit Sub
                                    End If
                                Next
                            End Sub
@@ -60,6 +58,40 @@ Public Class ГлавноеОкно
         Assert.That(Directory.Exists(Новый), [Is].False)
         Assert.That(Ф.User_нисп.Text, [Is].EqualTo("Пресет по умолчанию"))
         File.WriteAllText(Текущий, Было)
+    End Sub
+
+    <Test>
+    Public Sub УдалениеПользователяЧьяПапкаУжеУдаленаИДругихНет()
+        Dim Ф As ZenraVo.ФормА = Forms.ФормА
+        Dim Убрана As String = Path.Combine(Среда.Папка, "Пресет.bak")
+        Directory.Move(Среда.Польз, Убрана)                       ' папку удалили вручную, других пользователей нет
+        Try
+            Ф.User_нисп.Text = "Пресет по умолчанию"
+            Ответить("Yes") : Ответить("OK")
+            Среда.Нажать(Ф, "Удалить_польз_кн_Click")
+            Assert.That(Ф.User_нисп.Items, [Is].Empty)
+        Finally
+            Directory.Move(Убрана, Среда.Польз)
+            Ф.User_нисп.Text = "Пресет по умолчанию"
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub ЗанятыйФайлОтчётаНеОстанавливаетПрограммуИСтрокаНеТеряется()
+        Dim Файл As String = Path.Combine(Среда.Папка, "Отчёты", Format(Today, "dd.MM.yyyy") & ".txt")
+        Dim Держит As New FileStream(Файл, FileMode.OpenOrCreate, FileAccess.ReadWrite, FileShare.None)   ' другая программа держит файл
+        Dim Отпущен As Boolean = False
+        Dim Отпустить As New Threading.Timer(Sub()
+                                                 Отпущен = True
+                                                 Держит.Dispose()
+                                             End Sub, Nothing, 3000, Threading.Timeout.Infinite)
+        ZenraVo.ЗаписьВотчёт.ЗаписатьВотчёт("12:00:00            Строка при занятом файле")
+        Dim Вернулась As Boolean = Not Отпущен
+        Отпустить.Dispose() : Держит.Dispose()
+        Assert.That(Вернулась, "запись не ждёт, пока файл отпустят")
+        StringAssert.Contains("Файл отчёта занят", Forms.ФормА.Tablo1.Text)
+        ZenraVo.ЗаписьВотчёт.ЗаписатьВотчёт("12:00:01            Следующая строка")
+        StringAssert.Contains("Строка при занятом файле", Среда.Отчёт())
     End Sub
 
     <Test>

@@ -99,6 +99,14 @@ Public Class ОкноОтчёта
     End Sub
 
     <Test>
+    Public Sub ПустыеСтрокиУбираются()
+        О.Tabl_Ot4et.Rows.Add() : О.Tabl_Ot4et.Rows.Add()
+        Dim Было As Integer = О.Tabl_Ot4et.RowCount
+        О.DelEmptySrings()
+        Assert.That(О.Tabl_Ot4et.RowCount, [Is].EqualTo(Было - 2))
+    End Sub
+
+    <Test>
     Public Sub ДлительностьАварииОтПропажиДоВосстановления()
         О.Tabl_Ot4et.ClearSelection()
         Ряд("Нет ЗВУКА L 11 раз").Cells("Событие").Selected = True

@@ -51,7 +51,7 @@ Public Class Работа
         Dim Ст As ZenraVo.Рстанции = Forms.Рстанции
         Ст.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
         For Р As Integer = 0 To 2
-            For Each К As String In {"LL", "RR", "Fn"}
+            For Each К As String In {"LL", "RR"}               ' Fn пуст, как после обновления таблицы во время контроля
                 Ст.Табл_Рстанции.Item(К, Р).Value = "0"
             Next
         Next
@@ -65,6 +65,17 @@ Public Class Работа
         Next
         Настр.YrovenNetZvyka_CB.SelectedItem = "16"
         StringAssert.Contains("Радио_Один    Нет ЗВУКА 1 раз", Среда.Отчёт())
+        Dim Порог As Reflection.FieldInfo = GetType(ZenraVo.ФормА).GetField("КсрабЗВ", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Dim Был As Object = Порог.GetValue(Forms.ФормА)
+        Порог.SetValue(Forms.ФормА, CByte(2))
+        Ст.Табл_Рстанции.Item("LL", 1).Value = 1 : Ст.Табл_Рстанции.Item("RR", 1).Value = 1 : Ст.Табл_Рстанции.Item("Fn", 1).Value = 0
+        Ст.Табл_Рстанции.CurrentCell = Ст.Табл_Рстанции.Item("Рстанция", 1)   ' канал 2: L 0 доходит до порога, у R одна сработка
+        For Т As Integer = 1 To 8
+            Среда.Нажать(Forms.ФормА, "TimerLR_Tick")
+            If Ст.Табл_Рстанции.Item("LL", 1).Value = 2 Then Exit For
+        Next
+        Порог.SetValue(Forms.ФормА, Был)
+        Assert.That(Ст.Табл_Рстанции.Item("LL", 1).Style.ForeColor, [Is].EqualTo(Color.OrangeRed))
     End Sub
 
     <Test>
@@ -80,6 +91,9 @@ Public Class Работа
         Настр.ListName_TB.Text = "FM"
         Настр.NastrFn()
         Assert.That(Настр.FnHwndList_Lb.Items.Count, [Is].EqualTo(1))
+        Настр.Проверок_Fn_за_1_цикл_опроса_CB.Text = "6"
+        Настр.Проверок_Fn_за_1_цикл_опроса_CB.Text = ""      ' поле стёрто при вводе: число проверок прежнее
+        Assert.That(Forms.ФормА.Max_Тиков_Fn, [Is].EqualTo(6))
         Dim Ст As ZenraVo.Рстанции = Forms.Рстанции
         Ст.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
         Ст.Табл_Рстанции.CurrentCell = Ст.Табл_Рстанции.Item("Рстанция", 0)
@@ -224,6 +238,11 @@ Public Class Оповещения
         ZenraVo.ТС.ОбновитьEM()
         Assert.That(Настр.Порт.Text, [Is].EqualTo("2525"))
         Assert.That(Настр.Tabl_EM.Item("ЭлПочта", 0).Value, [Is].EqualTo("ivanov@localhost"))
+        Настр.Пароль.Text = "se=cret"
+        ZenraVo.ТС.СохрНастрEM()
+        ZenraVo.ТС.ОбновитьEM()
+        Assert.That(Настр.Пароль.Text, [Is].EqualTo("se=cret"))
+        Настр.Пароль.Text = "secret" : ZenraVo.ТС.СохрНастрEM()
         Настр.Пароль.Text = ""
         ZenraVo.ТС.СохрНастрEM()
         Assert.That(Настр.Табло_Em.Text, [Is].EqualTo("Не все поля заполнены."))
@@ -305,11 +324,13 @@ Public Class Тюнер
     Public Sub РасписаниеОтключаетКонтрольСтанции()
         Dim Ст As ZenraVo.Рстанции = Forms.Рстанции
         Ст.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
-        Ст.Табл_Рстанции.Item("Вкл", 0).Value = Format(Now.AddHours(1), "HH:00")
-        Ст.Табл_Рстанции.Item("Откл", 0).Value = Format(Now.AddHours(2), "HH:00")
+        Ст.Табл_Рстанции.Item("Вкл", 0).Value = "25:99"               ' неверное время: эта строка пропускается, остальные проверяются
+        Ст.Табл_Рстанции.Item("Откл", 0).Value = "26:00"
+        Ст.Табл_Рстанции.Item("Вкл", 1).Value = Format(Now.AddHours(1), "HH:00")
+        Ст.Табл_Рстанции.Item("Откл", 1).Value = Format(Now.AddHours(2), "HH:00")
         Forms.ФормА.ПровВремениВклОтклКонтроляРст(New Label())
-        Assert.That(Ст.Табл_Рстанции.Item("Вкл", 0).Style.ForeColor, [Is].EqualTo(Color.OrangeRed))
-        StringAssert.Contains("Радио_Один    Контр р/ст ВЫКЛюч по расписанию", Среда.Отчёт())
+        Assert.That(Ст.Табл_Рстанции.Item("Вкл", 1).Style.ForeColor, [Is].EqualTo(Color.OrangeRed))
+        StringAssert.Contains("Радио_Два    Контр р/ст ВЫКЛюч по расписанию", Среда.Отчёт())
     End Sub
 
     <Test>
@@ -368,7 +389,7 @@ Public Class Тюнер
         Assert.That(Ф.L_lbl.Text & Ф.R_lbl.Text, [Is].EqualTo("76"))
         Assert.That(Ф.Zakr_LL.Height, [Is].EqualTo(30))
         Среда.Нажать(Ф, "SoundCheck_Bttn_Click")
-        StringAssert.EndsWith("Trevoga.wav", Forms.PLRs.WMP_F.URL)
+        StringAssert.EndsWith("Trevoga.wav", Forms.PLRs.WMP_1.URL)
     End Sub
 
     <Test>

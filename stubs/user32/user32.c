@@ -187,7 +187,7 @@ intptr_t FindWindowEx(intptr_t parent, intptr_t after, char *lpClassName, char *
     return 0;
 }
 
-intptr_t GetWindow(intptr_t hWnd, int64_t cmd)
+intptr_t GetWindow(intptr_t hWnd, uint32_t cmd)
 {
     struct tuner t;
     char buf[600];
