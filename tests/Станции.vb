@@ -51,9 +51,9 @@ Public Class Станции
         Ст.ОбновитьРС_Кн_Click(Nothing, EventArgs.Empty)
         Assert.That(Т.Item("Получатель", 1).Value, [Is].EqualTo("Петров"))
         Assert.That(Ст.Height, [Is].EqualTo(300))
-        Среда.Нажать(Ст, "TOP_age_MouseDown", Nothing, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-        Среда.Нажать(Ст, "TOP_age_MouseMove", Nothing, New MouseEventArgs(MouseButtons.Left, 0, 5, 0, 0))   ' верхний край на 5 вверх
-        Assert.That(Ст.Height, [Is].EqualTo(305))
+        Среда.Нажать(Ст, "TOP_age_MouseDown", Nothing, New MouseEventArgs(MouseButtons.Left, 1, 5, 1, 0))
+        Среда.Нажать(Ст, "TOP_age_MouseMove", Nothing, New MouseEventArgs(MouseButtons.Left, 0, 5, 0, 0))   ' верхний край на 1 вверх
+        Assert.That(Ст.Height, [Is].EqualTo(301))
     End Sub
 
     <Test>
