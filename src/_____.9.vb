@@ -106,7 +106,8 @@ Partial Public Class ФормА
         LR_S4_Zakr_L_PB.Height = 100
         LR_S4_Zakr_R_PB.Height = 100
         LR_S4_Zakr_Fn_PB.Height = 100
-        ' The user field is hidden and disabled while control runs. StopControl shows and enables it again.
+        ' The user field is hidden and disabled while control runs. StopControl shows and enables it
+        ' again.
         Top_lbl.Text = " " & User_нисп.Text
         User_нисп.Hide()
         User_нисп.Enabled = False
