@@ -1,5 +1,3 @@
-Imports ZenraVo.NatLang.GNL.Всё
-
 Partial Public Class Настр
     Inherits System.Windows.Forms.Form
 

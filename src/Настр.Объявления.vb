@@ -1,5 +1,4 @@
 Imports System.Runtime.InteropServices
-Imports ZenraVo.Основной
 Imports System.ComponentModel
 Imports System.Text
 
