@@ -11,9 +11,9 @@ Partial Public Class Настр
     Private Const WM_NCHITTEST As Integer = &H84
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         If m.Msg = WM_NCHITTEST Then ' позваляет перемешать за границы формы 
-            ' Answering every hit test with 2 (HTCAPTION) makes Windows treat the whole window as
-            ' its title bar, so the borderless form can be dragged from any point.
-            m.Result = CType(2, System.IntPtr)
+            ' Answering every hit test with HTCAPTION makes Windows treat the whole window as its
+            ' title bar, so the borderless form can be dragged from any point.
+            m.Result = New IntPtr(HTCAPTION)
         Else
             MyBase.WndProc(m)
         End If

@@ -164,18 +164,18 @@ Partial Public Class Настр
             PLRs.PlaySound2("Pic", "BG")
 
             Dim HWND As IntPtr
-            ' GetWindow is called with the Win32 codes 5 (first child) and 2 (next sibling). This
+            ' GetWindow is called with GW_CHILD (first child) and GW_HWNDNEXT (next sibling). This
             ' fixed path of child and sibling steps only lands on the carrier indicator while the
             ' tuner window keeps exactly this control layout. If the layout differs, the text read
             ' below will not match and the search counts as failed.
-            HWND = GetWindow(H, 5) 'Любой из этих способов возвращает следующее после окна настроек фм-радио по порядку подчинения объекта ОС, т.е. сегмент вставки
-            HWND = GetWindow(HWND, 5) 'Следующий объект ОС после сегмента вставки - это кнопка "Фаза"
-            HWND = GetWindow(HWND, 5) 'Следующий объект ОС после кнопки "Фаза" - это кнопка "Выбор аудиокарты"
-            HWND = GetWindow(HWND, 2) 'Ещё любой из этих двух способов возвращает элемент, предшествующий "Выбор аудиокарты", в моём случае он имеет арифметически большее значение индекса, т.е. будет ПОВЕРХ "Выбора аудиокарты"
-            HWND = GetWindow(HWND, 2) 'Ещё любой из этих двух способов возвращает элемент, предшествующий тому, что в строке выше, в моём случае это искомое абсолютное значение индекса поля метки несущей
-            HWND = GetWindow(HWND, 5)
-            HWND = GetWindow(HWND, 5)
-            HWND = GetWindow(HWND, 2) 'Ещё любой из этих двух способов возвращает элемент, предшествующий тому, что в строке выше, в моём случае это искомое абсолютное значение индекса ТЕКУЩЕГО состояния НАЛИЧИЯ несущей
+            HWND = GetWindow(H, GW_CHILD) 'Любой из этих способов возвращает следующее после окна настроек фм-радио по порядку подчинения объекта ОС, т.е. сегмент вставки
+            HWND = GetWindow(HWND, GW_CHILD) 'Следующий объект ОС после сегмента вставки - это кнопка "Фаза"
+            HWND = GetWindow(HWND, GW_CHILD) 'Следующий объект ОС после кнопки "Фаза" - это кнопка "Выбор аудиокарты"
+            HWND = GetWindow(HWND, GW_HWNDNEXT) 'Ещё любой из этих двух способов возвращает элемент, предшествующий "Выбор аудиокарты", в моём случае он имеет арифметически большее значение индекса, т.е. будет ПОВЕРХ "Выбора аудиокарты"
+            HWND = GetWindow(HWND, GW_HWNDNEXT) 'Ещё любой из этих двух способов возвращает элемент, предшествующий тому, что в строке выше, в моём случае это искомое абсолютное значение индекса поля метки несущей
+            HWND = GetWindow(HWND, GW_CHILD)
+            HWND = GetWindow(HWND, GW_CHILD)
+            HWND = GetWindow(HWND, GW_HWNDNEXT) 'Ещё любой из этих двух способов возвращает элемент, предшествующий тому, что в строке выше, в моём случае это искомое абсолютное значение индекса ТЕКУЩЕГО состояния НАЛИЧИЯ несущей
             'Теперь занимаемся вытаскиванием содержимого поля индикатора несущей, в нём м.б. только буквa "ОК", если её видно - поворотники проверяющей программы мигают:
             GetWindowText(HWND, TestFnString, TestFnString.Capacity)
             ' Both the "carrier on" and "carrier off" texts are accepted, so setup succeeds

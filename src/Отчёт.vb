@@ -166,15 +166,13 @@ Public Class Отчёт
         ' The window is minimised before it is hidden, and the tray icon becomes the way to bring
         ' it back.
         Focus_Out()
-        Dim F As IntPtr = Me.Handle
-        ShowWindow(F, 6) '6 = Свернуть
+        ShowWindow(Me.Handle, SW_MINIMIZE)
         Me.Hide()
         NotifyIconn.Visible = True
     End Sub
     Private Sub NotifyIconn_клк(sender As Object, e As EventArgs) Handles NotifyIconn.Click
-        Dim F As IntPtr = Me.Handle
-        ' Restore state 9 undoes the minimise done in ToTray_кн_клк before the form is shown.
-        ShowWindow(F, 9) '9 = ВосстанВсплыть
+        ' SW_RESTORE undoes the minimise done in ToTray_кн_клк before the form is shown.
+        ShowWindow(Me.Handle, SW_RESTORE)
         Me.Show()
         Me.BringToFront()
         ФормА.ФормА_LocationChanged(sender, e)
@@ -186,8 +184,7 @@ Public Class Отчёт
 
     Private Sub Svernut_кн_клк(sender As Object, e As EventArgs) Handles Svernut_кн.Click
         Focus_Out()
-        Dim F As IntPtr = Me.Handle
-        ShowWindow(F, 6) '6 = Свернуть
+        ShowWindow(Me.Handle, SW_MINIMIZE)
     End Sub
     Private Sub Off_кн_клк(sender As Object, e As EventArgs) Handles Off_кн.Click
         Focus_Out()

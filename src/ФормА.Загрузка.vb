@@ -7,7 +7,7 @@ Partial Public Class ФормА
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         If m.Msg = WM_NCHITTEST Then
-            m.Result = New IntPtr(2)
+            m.Result = New IntPtr(HTCAPTION)
         Else
             MyBase.WndProc(m)
         End If

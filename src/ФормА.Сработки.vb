@@ -34,7 +34,7 @@ Partial Public Class ФормА
             ' Setting Звук back to LimeGreen re-arms the sounds, which the loss branch plays only
             ' for LimeGreen rows. A Moccasin row stays silent.
             If Настр.ВозобновлЗвукОповещ_V.Checked = True And Рстанции.Табл_Рстанции.Item("Звук", CurRowNo).Style.BackColor <> Color.FromKnownColor(KnownColor.Moccasin) Then Рстанции.Табл_Рстанции.Item("Звук", CurRowNo).Style.BackColor = Color.LimeGreen
-            If Настр.Vsplivat_V.Checked = True Then ShowWindow(Me.Handle, 9) : Me.Show() : Me.BringToFront() : NotifyIconn.Visible = False
+            If Настр.Vsplivat_V.Checked = True Then ShowWindow(Me.Handle, SW_RESTORE) : Me.Show() : Me.BringToFront() : NotifyIconn.Visible = False
             ' In a single-line If, every colon-separated statement after Then is conditional, so
             ' the counter only grows when text is appended. Entries are joined without a
             ' separator: LL 3 adds "Name(L3)".
@@ -94,7 +94,7 @@ Partial Public Class ФормА
                 Else
                     If Short.Parse(Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value) >= КсрабЗВ Then
                         Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Style.ForeColor = Color.OrangeRed : Tablo1.ForeColor = Color.OrangeRed : Tablo1.Text = Split(TimeString, ":")(0) & ":" & Split(TimeString, ":")(1) & "  " & Рст & vbNewLine & Сообщ : Tablo1.Enabled = True : Tablo1.Visible = True : Tablo1.BringToFront()
-                        If Настр.Vsplivat_V.Checked = True Then ShowWindow(Me.Handle, 9) : Me.Show() : Me.BringToFront() : NotifyIconn.Visible = False
+                        If Настр.Vsplivat_V.Checked = True Then ShowWindow(Me.Handle, SW_RESTORE) : Me.Show() : Me.BringToFront() : NotifyIconn.Visible = False
                         ' These compare as strings against the text of the Byte settings.
                         If Настр.СМСнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = Fn_k1.ToString Or Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = Fn_k2.ToString) Then СМСзам &= Рст & "(L" & Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value.ToString & ")" : СМСзамN += 1
                         If Настр.СМСнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = Fn_k1.ToString Or Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = Fn_k2.ToString) Then СМСзам &= Рст & "(R" & Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value.ToString & ")" : СМСзамN += 1
@@ -104,7 +104,7 @@ Partial Public Class ФормА
                     End If
                     If Short.Parse(Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value) >= КсрабЗВ Then
                         Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Style.ForeColor = Color.OrangeRed : Tablo1.ForeColor = Color.OrangeRed : Tablo1.Text = Split(TimeString, ":")(0) & ":" & Split(TimeString, ":")(1) & "  " & Рст & vbNewLine & Сообщ : Tablo1.Enabled = True : Tablo1.Visible = True : Tablo1.BringToFront()
-                        If Настр.Vsplivat_V.Checked = True Then ShowWindow(Me.Handle, 9) : Me.Show() : Me.BringToFront() : NotifyIconn.Visible = False
+                        If Настр.Vsplivat_V.Checked = True Then ShowWindow(Me.Handle, SW_RESTORE) : Me.Show() : Me.BringToFront() : NotifyIconn.Visible = False
                         If Настр.СМСнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = Fn_k1.ToString Or Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = Fn_k2.ToString) Then СМСзам &= Рст & "(L" & Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value.ToString & ")" : СМСзамN += 1
                         If Настр.СМСнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = Fn_k1.ToString Or Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = Fn_k2.ToString) Then СМСзам &= Рст & "(R" & Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value.ToString & ")" : СМСзамN += 1
                         'ЕМ
@@ -133,7 +133,7 @@ Partial Public Class ФормА
                     ВремяОтчёта = Format(Now.Hour, "00") & ":" & Format(Now.Minute, "00") & ":" & Format(Now.Second, "00")
                     ЗаписьВотчёт.ЗаписатьВотчёт(ВремяОтчёта & "        " & Рстанции.Табл_Рстанции.Item("Рстанция", CurRowNo).Value.ToString & "    " & Сообщ & " " & Рстанции.Табл_Рстанции.Item("Fn", CurRowNo).Value.ToString & " раз")
                     Рстанции.Табл_Рстанции.Item("Fn", CurRowNo).Style.ForeColor = Color.OrangeRed : Tablo1.ForeColor = Color.OrangeRed : Tablo1.Text = Split(TimeString, ":")(0) & ":" & Split(TimeString, ":")(1) & "  " & Рст & vbNewLine & Сообщ : Tablo1.Enabled = True : Tablo1.Visible = True : Tablo1.BringToFront()
-                    If Настр.Vsplivat_V.Checked = True Then ShowWindow(Me.Handle, 9) : Me.Show() : Me.BringToFront() : NotifyIconn.Visible = False
+                    If Настр.Vsplivat_V.Checked = True Then ShowWindow(Me.Handle, SW_RESTORE) : Me.Show() : Me.BringToFront() : NotifyIconn.Visible = False
                     ' Fn notices are matched against smsFn_k1 and smsFn_k2, not the LL/RR
                     ' settings.
                     If Настр.СМСнетFn_V.Checked = True And (Рстанции.Табл_Рстанции.Item("Fn", CurRowNo).Value = smsFn_k1 Or Рстанции.Табл_Рстанции.Item("Fn", CurRowNo).Value = smsFn_k2) Then СМСfn &= Рст & "(" & Рстанции.Табл_Рстанции.Item("Fn", CurRowNo).Value.ToString & ")" : СМСfnN += 1

@@ -25,20 +25,19 @@ Partial Public Class ФормА
     Private Sub ToTray_Bttn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToTray_Bttn.Click
         ' Focus is parked on Focuss so the clicked button does not keep it.
         Focuss.Focus()
-        ' 6 is SW_MINIMIZE. The window is minimized, then hidden, and only the tray icon can bring
-        ' it back.
-        ShowWindow(Handle, 6)
+        ' The window is minimized, then hidden, and only the tray icon can bring it back.
+        ShowWindow(Handle, SW_MINIMIZE)
         Hide()
         NotifyIconn.Visible = True
     End Sub
     Private Sub Svernut_Bttn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Svernut_Bttn.Click
         Focuss.Focus()
-        ShowWindow(Handle, 6)
+        ShowWindow(Handle, SW_MINIMIZE)
     End Sub
     Private Sub NotifyIconn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NotifyIconn.Click
-        ' 9 is SW_RESTORE. Show and BringToFront are still needed, because Hide cleared
+        ' Show and BringToFront are still needed after SW_RESTORE, because Hide cleared
         ' visibility.
-        ShowWindow(Handle, 9)
+        ShowWindow(Handle, SW_RESTORE)
         Show()
         BringToFront()
         ФормА_LocationChanged(sender, e)
