@@ -144,10 +144,8 @@ Partial Public Class Настр
         ' The search runs on the UI thread without yielding, so this repaint is what makes "Идёт
         ' настройка..." visible before the work starts.
         NastrFn_Bttn.Refresh()
-        Dim H As Integer, I As Short
+        Dim H As Integer
         Dim TestFnString As New StringBuilder(256)
-        Dim W As Short = NastrFn_Bttn.Width - 3
-        I = 0
         ' FindWindow needs the exact caption, including the list name from ListName_TB. If the
         ' tuner has a different list open, it returns 0 and the else branch runs.
         H = ФормА.FindWindow(vbNullString, "Настройки - FM радио (" & ListName_TB.Text & ")")
@@ -343,17 +341,13 @@ Partial Public Class Настр
 
     Public Sub RefreshChnlsFromBehold_INI_кн_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshChnlsFromBehold_INI_кн.Click
         Dim INIPath As String = ""
-        Dim VchodnayaStringa, NewEntry, Имя As String
-        Имя = ""
+        Dim VchodnayaStringa As String
         Dim Var1 As Byte
-        Dim ИмяПунк As Short
         Dim N As Short
-        Dim NN As String
         Dim V As Boolean = False
         ' FreeFile gives an unused VB file number, and this handler closes that same number when
         ' it is done.
         Var1 = FreeFile()
-        ИмяПунк = 0
         PLRs.PlaySound2("Vshick", "BG")
         If Trim(Instance_CB.Text) = "" Then
             ' Example: with Instance_CB "Inst2", the path becomes
@@ -396,20 +390,17 @@ Partial Public Class Настр
 
             If VchodnayaStringa.StartsWith("Name=") Then N = N + 1
             If VchodnayaStringa.StartsWith("Name=") Then
-                NN = N.ToString
                 Рстанции.Табл_Рстанции.Rows.Add() 'Добавляем строку в стыковый гридвью
-                Рстанции.Табл_Рстанции("N", Рстанции.Табл_Рстанции.Rows.Count - 1).Value = NN
+                Рстанции.Табл_Рстанции("N", Рстанции.Табл_Рстанции.Rows.Count - 1).Value = N.ToString
                 Рстанции.Табл_Рстанции("Рстанция", Рстанции.Табл_Рстанции.Rows.Count - 1).Value = VchodnayaStringa.Replace("Name=", "")
             End If
-            Dim AAA As String
-            Dim BBB As String
+            Dim Частота As String
             If VchodnayaStringa.StartsWith("Frequency=") Then
-                AAA = VchodnayaStringa.Replace("Frequency=", "")
+                Частота = VchodnayaStringa.Replace("Frequency=", "")
                 ' The stored frequency is divided by 100, e.g. "10170" becomes 101.7. ToString
                 ' uses the current culture, so a Russian locale shows "101,7". A value that is not
                 ' an integer makes Int32.Parse throw.
-                BBB = (Int32.Parse(AAA) / 100).ToString
-                Рстанции.Табл_Рстанции("Частота", Рстанции.Табл_Рстанции.Rows.Count - 1).Value = BBB
+                Рстанции.Табл_Рстанции("Частота", Рстанции.Табл_Рстанции.Rows.Count - 1).Value = (Int32.Parse(Частота) / 100).ToString
                 ' Skipped stations leave V_рс unset (Nothing). The cell click handler treats that
                 ' the same as False.
                 If V = False Then Рстанции.Табл_Рстанции("V_рс", Рстанции.Табл_Рстанции.Rows.Count - 1).Value = True

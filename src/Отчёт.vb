@@ -311,7 +311,6 @@ Public Class Отчёт
     ''' </summary>
     Sub FromFormINI()
         Dim поиск As String
-        Dim сплит As String
         Dim ini_файл As String = Application.StartupPath & "\Пользователи\" & ФормА.User_нисп.Text & "\НастрОтчёта.ini"
         Dim ini_Num As Byte = FreeFile()
         Dim setting() As String = New String(1) {}
@@ -327,8 +326,7 @@ Public Class Отчёт
             FileOpen(ini_Num, ini_файл, OpenMode.Input)
             While Not EOF(ini_Num)
                 поиск = LineInput(ini_Num)
-                сплит = поиск
-                setting = сплит.Split(New Char() {"="c}, 2)
+                setting = поиск.Split(New Char() {"="c}, 2)
 
                 If поиск.StartsWith("ТаблОтчётов Top=") Then
                     Me.Top = setting(1)
@@ -403,7 +401,6 @@ Public Class Отчёт
     ''' </summary>
     Sub FromOt4etTXT(ByVal Datta As String)
         Dim Файл As String = Application.StartupPath & "\Отчёты\" & Datta & ".txt"
-        Dim СтрокаТаблОтчёта As String = ""
 
         Tabl_Ot4et.Rows.Clear()
         ' The old selection is gone after the grid is cleared, so the duration display is reset as
@@ -500,7 +497,6 @@ Public Class Отчёт
     ''' </summary>
     Private Sub Sobitie_CB_MouseClick(sender As Object, e As MouseEventArgs) Handles Sobitie_CB.MouseClick
         ОбновлОтчёта_тмр.Stop()
-        Dim NCB_Есть As Boolean = False
         Sobitie_CB.Items.Clear()
         Sobitie_CB.Items.Add("ВСЕ события")
         Sobitie_CB.Items.Add("Нет НЕСУЩЕЙ")

@@ -305,11 +305,10 @@ Public Class Рстанции
             ' FileOpen throws if number 40 is still open, hence the FileClose first. It also does
             ' not create folders, which is why the per-user folder is made above.
             FileClose(40) : FileOpen(40, Application.StartupPath + "\Пользователи\" + ФормА.User_нисп.Text + "\НастрРст.ini", OpenMode.Output)
-            Dim Variable As Integer = 40
-            PrintLine(Variable, "Рстанции Top=" & Me.Top)
-            PrintLine(Variable, "Рстанции Left=" & Me.Left)
-            PrintLine(Variable, "Рстанции Width=" & Me.Width)
-            PrintLine(Variable, "Рстанции Height=" & Me.Height)
+            PrintLine(40, "Рстанции Top=" & Me.Top)
+            PrintLine(40, "Рстанции Left=" & Me.Left)
+            PrintLine(40, "Рстанции Width=" & Me.Width)
+            PrintLine(40, "Рстанции Height=" & Me.Height)
             FileClose(40)
         Catch
             FileClose(40)
@@ -370,11 +369,10 @@ Public Class Рстанции
     ''' method returns before Rows.Clear and the grid keeps its rows.
     ''' </summary>
     Sub ЗаполнитьСписокРстанций()
-        Dim parts As String = ""
+        Dim filepath As String = Application.StartupPath + "\Пользователи\" + ФормА.User_нисп.Text + "\Рстанции.ini"
         Dim fn As Byte = FreeFile()
-        parts = Application.StartupPath + "\Пользователи\" + ФормА.User_нисп.Text + "\Рстанции.ini"
-        If Not System.IO.File.Exists(parts) Then 'проверяем наличие файла, открываем только если он есть.
-            MsgBox("Файла настроек радиостанций" + vbCrLf + parts + vbCrLf + "не существует.", , Application.ProductName)
+        If Not System.IO.File.Exists(filepath) Then 'проверяем наличие файла, открываем только если он есть.
+            MsgBox("Файла настроек радиостанций" + vbCrLf + filepath + vbCrLf + "не существует.", , Application.ProductName)
             Exit Sub
         End If
         ' bytIndex is a Byte, so the 257th line (index 256) throws on conversion and ends the
@@ -382,9 +380,9 @@ Public Class Рстанции
         Dim bytIndex As Byte
         Dim strText As String
         Try
-            FileClose(fn) : FileOpen(fn, parts, OpenMode.Input)
+            FileClose(fn) : FileOpen(fn, filepath, OpenMode.Input)
         Catch ex As Exception
-            MsgBox((parts + vbCrLf) + ex.Message)
+            MsgBox((filepath + vbCrLf) + ex.Message)
             Exit Sub
         End Try
         Табл_Рстанции.Rows.Clear()
@@ -407,11 +405,11 @@ Public Class Рстанции
 
                 If Boolean.Parse(Split(strText, "•")(3)) = ("True") Then Табл_Рстанции.Item("Звук", bytIndex).Style.BackColor = Color.LimeGreen
 
-                Табл_Рстанции.Item("Откл", bytIndex).Value = Split(strText, "•")(4).ToString
-                Табл_Рстанции.Item("Вкл", bytIndex).Value = Split(strText, "•")(5).ToString
-                Табл_Рстанции.Item("Nтелефона", bytIndex).Value = Split(strText, "•")(6).ToString
+                Табл_Рстанции.Item("Откл", bytIndex).Value = Split(strText, "•")(4)
+                Табл_Рстанции.Item("Вкл", bytIndex).Value = Split(strText, "•")(5)
+                Табл_Рстанции.Item("Nтелефона", bytIndex).Value = Split(strText, "•")(6)
 
-                Табл_Рстанции.Item("Получатель", bytIndex).Value = Split(strText, "•")(7).ToString
+                Табл_Рстанции.Item("Получатель", bytIndex).Value = Split(strText, "•")(7)
 
                 Табл_Рстанции.Item("V_SMS", bytIndex).Value = Boolean.Parse(Split(strText, "•")(8))
 
@@ -969,11 +967,10 @@ Public Class Рстанции
         Else
             hBhWnd = FindWindow(WIN_CLASS, APP_NAME)
         End If
-        Dim Message As Integer = WM_BHCMD + 1
         ' Tells the tuner program to switch channel. lParam is the 1-based row number, so row 0
         ' asks for channel 1. This is the same numbering as the [FMn] sections written by
         ' NastrKanalovBehold, so the grid order and the channel file must stay in step.
-        Dim nM As Integer = SendMessageA(hBhWnd, WM_BHCMD, Message, nMRST + 1)
+        SendMessageA(hBhWnd, WM_BHCMD, WM_BHCMD + 1, nMRST + 1)
         ФормА.ChInfo() '--------------------------------------
 
         ' Resets every cell's background except the toggle columns, whose colour carries state.

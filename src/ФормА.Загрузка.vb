@@ -110,11 +110,9 @@ Partial Public Class ФормА
             hBhWnd = FindWindow(WIN_CLASS, "BeholdTV." & Настр.Instance_CB.Text)
         End If
 
-        Dim Результат, РезультатЗвук, ГлавноеОкно As Integer
+        Dim ГлавноеОкно As Integer
         Dim Т As String
-        Dim Команда As Integer
-        Команда = 1304          'определение номера установки громкости для программы Behold
-        Результат = SendMessageA(hBhWnd, WM_BHCMD, Команда, ЗначениеСмещенияГромкостиW)       'передача команды в Behold
+        SendMessageA(hBhWnd, WM_BHCMD, 1304, ЗначениеСмещенияГромкостиW)       'передача в Behold команды установки громкости
 
         If APP_NAME.Contains(".") Then
             'настройка показа номера только в случае нахождения произвольного номера телевизионной станции
@@ -124,13 +122,9 @@ Partial Public Class ФормА
         End If
 
 
-        Dim Команда1 As Integer
-        Команда1 = 1247         'получение из Behold значения установленной громкости (не нужно, это для отладки программы)
-        РезультатЗвук = SendMessageA(hBhWnd, WM_BHCMD, Команда1, 0)
+        SendMessageA(hBhWnd, WM_BHCMD, 1247, 0)         'получение из Behold значения установленной громкости (не нужно, это для отладки программы)
 
-        Dim Команда2 As Integer
-        Команда2 = 1309         'получение из Behold номера канала (не нужно, это для отладки программы)
-        ГлавноеОкно = SendMessageA(hBhWnd, WM_BHCMD, Команда2, 0)
+        ГлавноеОкно = SendMessageA(hBhWnd, WM_BHCMD, 1309, 0)         'получение из Behold номера канала (не нужно, это для отладки программы)
         If ГлавноеОкно = 0 Then
             ChnlName_lbl.Text = "BeholdTV." & Настр.Instance_CB.Text.ToString
             ChnlName_lbl.ForeColor = Color.OrangeRed
@@ -228,10 +222,7 @@ Partial Public Class ФормА
             End If
 
 
-            Dim Результат As Integer
-            Dim Команда As Integer
-            Команда = 1304          'определение номера установки громкости для программы Behold
-            Результат = SendMessageA(hBhWnd, WM_BHCMD, Команда, ТочкаВыхода)       'передача команды в Behold
+            SendMessageA(hBhWnd, WM_BHCMD, 1304, ТочкаВыхода)       'передача в Behold команды установки громкости
 
         End If
     End Sub

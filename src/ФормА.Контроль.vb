@@ -216,13 +216,11 @@ Partial Public Class ФормА
     End Sub
     
     Sub ChInfo()
-        Dim ChnlN, MsgRetB As Integer
+        Dim ChnlN As Integer
         Dim ChName As String = ""
-        Dim Msg1310 As Integer = 1310
-        Dim Msg1311 As Integer = 1311
 
-        MsgRetB = SendMessageA(hBhWnd, WM_BHCMD, Msg1310, 0)
-        ChnlN = SendMessageA(hBhWnd, WM_BHCMD, Msg1311, 0)
+        SendMessageA(hBhWnd, WM_BHCMD, 1310, 0)
+        ChnlN = SendMessageA(hBhWnd, WM_BHCMD, 1311, 0)
         
         ' Valid channel numbers are 1 to RowCount. Anything else is reported, but only while
         ' Refresh_Bttn is visible.
@@ -268,20 +266,17 @@ Partial Public Class ФормА
             Index = ChnlN
         End If
 
-        Dim TTT As String
         If Рстанции.Табл_Рстанции.Item("Рстанция", Index - 1).Value = Nothing Then
         Else
-            TTT = Рстанции.Табл_Рстанции.Item("Рстанция", Index - 1).Value.ToString
-            NazvKanala = Trim(TTT)
+            NazvKanala = Trim(Рстанции.Табл_Рстанции.Item("Рстанция", Index - 1).Value.ToString)
         End If
     End Function
     
     Private Sub NextCh()
         Dim ChnlN As Integer
         Dim ChName As String = ""
-        Dim Msg1311const As Integer = 1311
 
-        ChnlN = SendMessageA(hBhWnd, WM_BHCMD, Msg1311const, 0)
+        ChnlN = SendMessageA(hBhWnd, WM_BHCMD, 1311, 0)
 
         ' Here 0 is accepted, unlike in ChInfo. NazvKanala maps 0 to the first row.
         If ChnlN > Рстанции.Табл_Рстанции.RowCount Or ChnlN < 0 Then
@@ -316,8 +311,7 @@ Partial Public Class ФормА
                 For i As Integer = 0 To Рстанции.Табл_Рстанции.RowCount - 1
                     If Рстанции.Табл_Рстанции.Item("V_рс", i).Value = True And Рстанции.Табл_Рстанции.Item("Вкл", i).Style.ForeColor <> Color.OrangeRed Then
                 
-                        Dim Msg1225 As Integer = 1225
-                        Dim MsgRet As Integer = SendMessageA(hBhWnd, WM_BHCMD, Msg1225, ChnlN + 1)   ' the tuner counts channels from 1
+                        SendMessageA(hBhWnd, WM_BHCMD, 1225, ChnlN + 1)   ' the tuner counts channels from 1
                         CurrRowN = ChnlN
                         Рстанции.Табл_Рстанции.CurrentCell = Рстанции.Табл_Рстанции.Item("Рстанция", ChnlN)
                         Рстанции.Табл_Рстанции.ClearSelection()
@@ -361,8 +355,7 @@ Partial Public Class ФормА
                     If Рстанции.Табл_Рстанции.Item("V_рс", T).Value.ToString = "True" And Рстанции.Табл_Рстанции.Item("Вкл", T).Style.ForeColor <> Color.OrangeRed Then
                         ChnlN = T + 1
                         CurrRowN = T
-                        Dim Msg1225 As Integer = 1225
-                        Dim MsgRet As Integer = SendMessageA(hBhWnd, WM_BHCMD, Msg1225, ChnlN)
+                        SendMessageA(hBhWnd, WM_BHCMD, 1225, ChnlN)
                         Рстанции.Табл_Рстанции.Refresh()
                         Call ChInfo()
                         Exit For

@@ -15,7 +15,6 @@ Partial Public Class ФормА
         If Not TimerLR.Enabled Then
             ЗаписатьВотчёт("" & времячас & "            Программа ЗАКРЫТА")
         Else
-            Dim времямес As String = Format(Now.Month, "00")
             Dim времядата As String = Now.ToShortDateString
             Dim времячасмин As String = Format(Now.Hour, "00") + ":" + Format(Now.Minute, "00")
             ЗаписатьВотчёт("" & времячас & "            Программа ЗАКРЫТА аварийно")
@@ -194,12 +193,8 @@ Partial Public Class ФормА
 
     End Sub
     Private Sub GrBeholda_Bttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GrBeholda_Bttn.Click
-        Dim p3 As Integer
-        Dim p4 As Integer
-
         SoundMuteBehold = Not SoundMuteBehold
-        p3 = 1306
-        p4 = SendMessageA(hBhWnd, WM_BHCMD, p3, CUInt(SoundMuteBehold)) 'включаем-выключаем динамик бихевиориста
+        SendMessageA(hBhWnd, WM_BHCMD, 1306, CUInt(SoundMuteBehold)) 'включаем-выключаем динамик бихевиориста
         If SoundMuteBehold = True Then
             GrBeholda_Bttn.Image = My.Resources.SoundOff
         End If
@@ -288,16 +283,13 @@ Partial Public Class ФормА
         Focuss.Focus()
     End Sub
     Private Sub Автопрослушка_р_станций()
-        Dim p3 As Integer
-        Dim p4 As Integer
         ' Convert.ToInt16 throws on non-numeric setting text.
         Dim ЦIклovprослуш As Int16 = Convert.ToInt16(Настр.Циклов_автопрослушки_нисп.Text)
         Dim ДлительнАвтопр1ст As Int16 = Convert.ToInt16(Настр.Длитть_автопросл_1станции_нисп.Text)
         ' Integer division: a 25 s setting gives 12. A setting below 2 gives 0, and the Interval
         ' setter then throws.
         Dim ДлительнАвтопрослуш1_2 As Int16 = ДлительнАвтопр1ст \ 2 'Целочисленное Деление На 2
-        p3 = 1225
-        p4 = SendMessageA(hBhWnd, WM_BHCMD, p3, 1) 'USB-1
+        SendMessageA(hBhWnd, WM_BHCMD, 1225, 1) 'USB-1
         ' Auto-listen always begins at table row 0, so the table must have at least one row.
         ChnlName_lbl.Text = Рстанции.Табл_Рстанции("Рстанция", 0).Value
         Рстанции.Табл_Рстанции("N", 0).Style.BackColor = Color.LightSeaGreen
