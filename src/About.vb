@@ -63,10 +63,10 @@ Public NotInheritable Class About
     Private Sub Form_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         If Moving Then
 
-            Dim OldBarPos As New Point
-            OldBarPos.X = Me.Location.X + (e.X - MouseDownX)
-            OldBarPos.Y = Me.Location.Y + (e.Y - MouseDownY)
-            Me.Location = OldBarPos
+            Dim NewPos As New Point
+            NewPos.X = Me.Location.X + (e.X - MouseDownX)
+            NewPos.Y = Me.Location.Y + (e.Y - MouseDownY)
+            Me.Location = NewPos
         End If
     End Sub
 

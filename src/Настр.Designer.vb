@@ -202,7 +202,7 @@ Partial Class Настр
         Me.ТекстСМС_ТБ = New System.Windows.Forms.TextBox()
         Me.Знаков_Л = New System.Windows.Forms.Label()
         Me.ТекущийБаланс_Л = New System.Windows.Forms.Label()
-        Me.Табло_СМС_eeee = New System.Windows.Forms.Label()
+        Me.Табло_СМС = New System.Windows.Forms.Label()
         Me.Label17 = New System.Windows.Forms.Label()
         Me.СброситьЦветаСМС_Кн = New System.Windows.Forms.Button()
         Me.ClearTableСМС_Bttn = New System.Windows.Forms.Button()

@@ -55,7 +55,7 @@ Partial Public Class Настр
 
     Private ВыделСтанция As String = ""
 
-    Dim s As New Text.StringBuilder(256)
+    Dim TestFnBuffer As New Text.StringBuilder(256)
 
 #End Region
 

@@ -135,20 +135,20 @@ Partial Public Class Настр
         End While
         ' Only playback endpoints are listed.
         Dim enumerator As New NAudio.CoreAudioApi.MMDeviceEnumerator
-        Dim TTT As NAudio.CoreAudioApi.MMDeviceCollection =
+        Dim OutputDevices As NAudio.CoreAudioApi.MMDeviceCollection =
             enumerator.EnumerateAudioEndPoints(NAudio.CoreAudioApi.DataFlow.Render,
                                                NAudio.CoreAudioApi.DeviceState.Active)
         OutDevice_LB.Items.Clear()
         OutDevice_LB.SelectedItems.Clear()
-        For i = 0 To TTT.Count - 1
-            Совместимые = TTT(i).ToString
+        For i = 0 To OutputDevices.Count - 1
+            Совместимые = OutputDevices(i).ToString
             For waveOutDevice = 0 To Количество_Устройств - 1
                 Dim deviceInfo = NAudio.Wave.WaveOut.GetCapabilities(waveOutDevice)
                 ' One endpoint is added once for each wave-out name it contains, so the same
                 ' endpoint can appear more than once.
                 If Совместимые.Contains(deviceInfo.ProductName) Then
                     ' The MMDevice object itself is stored, and the list shows its ToString text.
-                    OutDevice_LB.Items.Add(TTT(i))
+                    OutDevice_LB.Items.Add(OutputDevices(i))
                     ' The cue sounds once per match, so a refresh with three matches plays it
                     ' three times.
                     PLRs.PlaySound2("Pic", "Wait")

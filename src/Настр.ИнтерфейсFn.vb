@@ -48,14 +48,14 @@ Partial Public Class Настр
 
     Private Sub BeholdPyt_Bttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BeholdPyt_Bttn.Click
         Dim FolderBrowse As New FolderBrowserDialog
-        Dim Ttt As String = ""
+        Dim ВыбраннаяПапка As String
         FolderBrowse.SelectedPath = BeholdPyt_TB.Text
         ' The dialog's result is not checked. Cancel leaves SelectedPath at its starting value, so
         ' the empty test only catches an empty text box.
         FolderBrowse.ShowDialog()
-        Ttt = FolderBrowse.SelectedPath
-        If Ttt = "" Then Focuss.Focus() : Exit Sub
-        BeholdPyt_TB.Text = Ttt & "\"
+        ВыбраннаяПапка = FolderBrowse.SelectedPath
+        If ВыбраннаяПапка = "" Then Focuss.Focus() : Exit Sub
+        BeholdPyt_TB.Text = ВыбраннаяПапка & "\"
         ' Appending "\" to a path that already ends in one gives "\\", which this collapses.
         BeholdPyt_TB.Text = Replace(BeholdPyt_TB.Text, "\\", "\")
         ' This is only a warning. The path is kept even when it does not end in BeholdTV\.
@@ -69,7 +69,7 @@ Partial Public Class Настр
     ''' <summary>
     ''' Clicking the message clears it and resets the setup button's caption.
     ''' </summary>
-    Private Sub Tablo12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tablo1.Click
+    Private Sub Tablo1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tablo1.Click
         Tablo1.Text = ""
         NastrFn_Bttn.Text = "Настроить контроль Fn"
         NastrFn_Bttn.ForeColor = Color.FromKnownColor(KnownColor.Control)
@@ -248,8 +248,8 @@ Partial Public Class Настр
     Public Function TestFn()        'Разбираем статус наличия в эфире несущей частоты
         Dim Hwnd As Integer = Integer.Parse(FnHwndList_Lb.SelectedItem) 'За дескриптор окна, статус которого надо исследовать, приняли выбранный в списке элемент ЕГО номер
         Dim FnOtvet As String = ""
-        GetWindowText(Hwnd, s, s.Capacity)
-        If s.ToString = "OK" Then
+        GetWindowText(Hwnd, TestFnBuffer, TestFnBuffer.Capacity)
+        If TestFnBuffer.ToString = "OK" Then
             FnOtvet = "Fn ЕСТЬ"
             ФормА.FnOK_lbl.Text = "Оk"
             ФормА.FnOK_lbl.ForeColor = Color.LimeGreen
@@ -257,7 +257,7 @@ Partial Public Class Настр
             FnOtvet = "Fn НЕТ"                               'и "отвинчивается" при её выключении
             ФормА.FnOK_lbl.Text = "!!!"
             ФормА.FnOK_lbl.ForeColor = Color.OrangeRed
-            If s.ToString = "" Then
+            If TestFnBuffer.ToString = "" Then
                 ФормА.FnOK_lbl.Text = "Off"
                 ФормА.FnOK_lbl.ForeColor = Color.OrangeRed
             End If
@@ -327,14 +327,14 @@ Partial Public Class Настр
     Private Sub SelectRstList_Bttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectRstList_Bttn.Click
 
         Dim SelectList As New OpenFileDialog
-        Dim Ttt As String = ""
+        Dim ВыбранныйФайл As String
         SelectList.InitialDirectory = BeholdPyt_TB.Text
         SelectList.ShowDialog()
-        Ttt = SelectList.FileName
-        If Ttt = "" Then Focuss.Focus() : Exit Sub
+        ВыбранныйФайл = SelectList.FileName
+        If ВыбранныйФайл = "" Then Focuss.Focus() : Exit Sub
         ' Only the base name is kept. The INI file is later looked for under the Behold folder,
         ' not in the folder where it was picked.
-        ListName_TB.Text = Path.GetFileNameWithoutExtension(Ttt)
+        ListName_TB.Text = Path.GetFileNameWithoutExtension(ВыбранныйФайл)
         Focuss.Focus()
 
     End Sub
@@ -342,12 +342,12 @@ Partial Public Class Настр
     Public Sub RefreshChnlsFromBehold_INI_кн_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshChnlsFromBehold_INI_кн.Click
         Dim INIPath As String = ""
         Dim VchodnayaStringa As String
-        Dim Var1 As Byte
+        Dim F As Byte
         Dim N As Short
         Dim V As Boolean = False
         ' FreeFile gives an unused VB file number, and this handler closes that same number when
         ' it is done.
-        Var1 = FreeFile()
+        F = FreeFile()
         PLRs.PlaySound2("Vshick", "BG")
         If Trim(Instance_CB.Text) = "" Then
             ' Example: with Instance_CB "Inst2", the path becomes
@@ -372,7 +372,7 @@ Partial Public Class Настр
         Рстанции.Табл_Рстанции.ClearSelection()
 
         Try
-            FileOpen(Var1, INIPath, OpenMode.Input)
+            FileOpen(F, INIPath, OpenMode.Input)
         Catch
             MsgBox("Ошибка открытия файла ini FM радиостанций Behold." & vbCr & INIPath & _
                    vbCr & "Возможно, его не существует или он занят другим приложением." & _
@@ -382,8 +382,8 @@ Partial Public Class Настр
         ' A SkipThis line sets V for the Frequency lines that follow it. A station without its own
         ' SkipThis keeps the previous station's value. Each Frequency= must come after a Name=
         ' line, because it writes into the last added row.
-        While Not EOF(Var1)
-            VchodnayaStringa = LineInput(Var1)
+        While Not EOF(F)
+            VchodnayaStringa = LineInput(F)
             If VchodnayaStringa = "SkipThis=1" Then V = True
             If VchodnayaStringa = "SkipThis=0" Then V = False
 
@@ -409,7 +409,7 @@ Partial Public Class Настр
                 Рстанции.Табл_Рстанции("Звук", Рстанции.Табл_Рстанции.Rows.Count - 1).Value = My.Resources.SoundOn
             End If
         End While
-        FileClose(Var1)
+        FileClose(F)
         Focus_Out()
     End Sub
     Private Sub MyEvents_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -130,7 +130,7 @@ Partial Public Class Настр
         Me.WindowState = FormWindowState.Minimized
     End Sub
 
-    Private Sub Табло_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tablo.Click, Табло_СМС_eeee.Click, Табло_Em.Click
+    Private Sub Табло_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tablo.Click, Табло_СМС.Click, Табло_Em.Click
         sender.Text = ""
         Focus_Out()
     End Sub
@@ -341,15 +341,15 @@ Partial Public Class Настр
             If Not SMSport.IsOpen Then Throw New IOException("Порт " & Port_CB.Text & " не подключен")
             Отправлено = МодемКоманда("AT+CMGF=1" & vbCr, "OK") AndAlso МодемКоманда("AT+CSCS=""UCS2""" & vbCr, "OK") AndAlso
                 МодемКоманда("AT+CMGS=""" & UCS2(Nphone) & """" & vbCr, ">") AndAlso МодемКоманда(UCS2(If(Transliter_V.Checked, Транслит(Текст), Текст)) & Chr(26), "OK")
-            If Not Отправлено Then Табло_СМС_eeee.Text = "Модем не принял СМС на номер " & Nphone
+            If Not Отправлено Then Табло_СМС.Text = "Модем не принял СМС на номер " & Nphone
         Catch ex As Exception
-            Табло_СМС_eeee.Text = "Ошибка отправки СМС через модем" & vbNewLine & ex.Message
+            Табло_СМС.Text = "Ошибка отправки СМС через модем" & vbNewLine & ex.Message
         End Try
         Табл.Item("Nтелефона", I).Style.BackColor = If(Отправлено, Color.Green, Color.OrangeRed)
         Табл.Item("Получатель", I).Style.BackColor = If(Отправлено, Color.Green, Color.OrangeRed)
         Табл.Item("Nтелефона", I).Style.ForeColor = Color.Gainsboro
         Табл.Item("Получатель", I).Style.ForeColor = Color.Gainsboro
-        If Not Отправлено Then Табло_СМС_eeee.ForeColor = Color.OrangeRed
+        If Not Отправлено Then Табло_СМС.ForeColor = Color.OrangeRed
         Текст = Replace(Текст, "            ", " ")
         If СМСвручную Then
             ЗаписьВотчёт.ЗаписатьВотчёт(TimeStamp + "            " + Текст + " " + ФИО + If(Отправлено, " СМС отправлено вручную", " СМС отправить НЕ УДАЛОСЬ"))

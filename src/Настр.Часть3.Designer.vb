@@ -796,7 +796,7 @@ Partial Class Настр
         СМС.Controls.Add(Me.ТекстСМС_ТБ)
         СМС.Controls.Add(Me.Знаков_Л)
         СМС.Controls.Add(Me.ТекущийБаланс_Л)
-        СМС.Controls.Add(Me.Табло_СМС_eeee)
+        СМС.Controls.Add(Me.Табло_СМС)
         СМС.Controls.Add(Me.Label17)
         СМС.Controls.Add(Me.СброситьЦветаСМС_Кн)
         СМС.Controls.Add(Me.ClearTableСМС_Bttn)

@@ -460,17 +460,17 @@ Partial Class Настр
         ТекущийБаланс_Л.Text = "Текущий баланс"
         ТекущийБаланс_Л.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'Табло_СМС_eeee
+        'Табло_СМС
         '
-        Табло_СМС_eeee.Cursor = System.Windows.Forms.Cursors.Hand
-        Табло_СМС_eeee.Font = New System.Drawing.Font("Arial Narrow", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
-        Табло_СМС_eeee.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer))
-        Табло_СМС_eeee.Location = New System.Drawing.Point(3, 30)
-        Табло_СМС_eeee.Name = "Табло_СМС_eeee"
-        Табло_СМС_eeee.Size = New System.Drawing.Size(674, 100)
-        Табло_СМС_eeee.TabIndex = 446
-        Табло_СМС_eeee.Text = "Табло" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "2" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "3" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "4" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "5" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "6"
-        Табло_СМС_eeee.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Табло_СМС.Cursor = System.Windows.Forms.Cursors.Hand
+        Табло_СМС.Font = New System.Drawing.Font("Arial Narrow", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
+        Табло_СМС.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer))
+        Табло_СМС.Location = New System.Drawing.Point(3, 30)
+        Табло_СМС.Name = "Табло_СМС"
+        Табло_СМС.Size = New System.Drawing.Size(674, 100)
+        Табло_СМС.TabIndex = 446
+        Табло_СМС.Text = "Табло" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "2" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "3" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "4" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "5" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "6"
+        Табло_СМС.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label17
         '

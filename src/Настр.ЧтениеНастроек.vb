@@ -30,20 +30,18 @@ Partial Public Class Настр
         Dim Шрифт_размер As String = "10"
         Dim есть_ли_шрифт As Boolean = False
 
-        Dim ПолеНаст As String
+        Dim ФайлНаст As String
 
-        ПолеНаст = ""
-
-        ПолеНаст = Application.StartupPath & "\Пользователи\" & ФормА.User_нисп.Text & "\Nastr.ini"
+        ФайлНаст = Application.StartupPath & "\Пользователи\" & ФормА.User_нисп.Text & "\Nastr.ini"
         ' With no settings file, every control keeps its designer value.
-        If Not File.Exists(ПолеНаст) Then
-            MsgBox("Файла настроек программы" & vbCrLf & ПолеНаст & vbCrLf & "не существует." & vbCrLf & "Программа будет настроена по умолчанию.", , Application.ProductName)
+        If Not File.Exists(ФайлНаст) Then
+            MsgBox("Файла настроек программы" & vbCrLf & ФайлНаст & vbCrLf & "не существует." & vbCrLf & "Программа будет настроена по умолчанию.", , Application.ProductName)
             ' This jump also skips the font step and the window position step at the end, not just
             ' the reading loop.
             GoTo ДаЛейб
         End If
 
-        FileOpen(F, ПолеНаст, OpenMode.Input)
+        FileOpen(F, ФайлНаст, OpenMode.Input)
 
         Do While Not EOF(F)
             Str = LineInput(F)

@@ -74,7 +74,7 @@ Partial Class Настр
     Friend WithEvents ТекстСМС_ТБ As System.Windows.Forms.TextBox
     Friend WithEvents Знаков_Л As System.Windows.Forms.Label
     Friend WithEvents ТекущийБаланс_Л As System.Windows.Forms.Label
-    Friend WithEvents Табло_СМС_eeee As System.Windows.Forms.Label
+    Friend WithEvents Табло_СМС As System.Windows.Forms.Label
     Friend WithEvents ОтправитьСМС_Кн As System.Windows.Forms.Button
 
 #End Region

@@ -138,10 +138,10 @@ Public Class Отчёт
     End Sub
 #End Region
 
-    Private Sub Радиостанции_Resize(sender As Object, e As EventArgs) Handles Me.Resize
-        Rst_Resize()
+    Private Sub Отчёт_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+        ПодогнатьТаблицу()
     End Sub
-    Private Sub Rst_Resize()
+    Private Sub ПодогнатьТаблицу()
         ' Ot4et_Resize also handles Resize and sets this height with another formula, so keep the
         ' two consistent.
         Tabl_Ot4et.Height = Me.Height - Tabl_Ot4et.Top - 59
@@ -304,10 +304,9 @@ Public Class Отчёт
 
 #Region "INI-Файл настроек формы отчёта"
     ''' <summary>
-    ''' Reads key=value lines. setting(1) is the text between the first and the second "=", so a
-    ''' value containing "=" is cut short. Sizes are converted implicitly when assigned. A bad
-    ''' number throws, and the catch stops reading the lines that follow. A missing file shows a
-    ''' message and leaves the defaults.
+    ''' Reads key=value lines. setting(1) is all the text after the first "=". Sizes are converted
+    ''' implicitly when assigned. A bad number throws, and the catch stops reading the lines that
+    ''' follow. A missing file shows a message and leaves the defaults.
     ''' </summary>
     Sub FromFormINI()
         Dim поиск As String
@@ -1029,9 +1028,9 @@ Public Class Отчёт
     Private Sub DlitAvarii()
         Dim DDA As DateTime
         Dim CDA As Date
+        Dim DDTchas As Long
         Dim DDTmin As Long
         Dim DDTsec As Long
-        Dim DDTtic As Long
         Dim IndexStr As Integer
 
         For IndexStr = 0 To Tabl_Ot4et.Rows.Count - 1
@@ -1065,18 +1064,18 @@ Public Class Отчёт
         ' Each DateDiff gives the whole span in one unit, so the finer units are reduced below.
         ' For example, 10:15:40 to 12:03:10 gives 1 hour, 107 minutes and 6450 seconds. Then 107 -
         ' 60 = 47 minutes and 6450 - 3600 - 2820 = 30 seconds, shown as 01:47:30.
-        DDTmin = DateDiff(DateInterval.Hour, DDA, CDA)
-        DDTsec = DateDiff(DateInterval.Minute, DDA, CDA)
-        DDTtic = DateDiff(DateInterval.Second, DDA, CDA)
+        DDTchas = DateDiff(DateInterval.Hour, DDA, CDA)
+        DDTmin = DateDiff(DateInterval.Minute, DDA, CDA)
+        DDTsec = DateDiff(DateInterval.Second, DDA, CDA)
 
         ' Abs makes the result the same whichever of the two rows holds the earlier time.
+        DDTchas = Math.Abs(DDTchas)
         DDTmin = Math.Abs(DDTmin)
         DDTsec = Math.Abs(DDTsec)
-        DDTtic = Math.Abs(DDTtic)
-        DDTsec -= DDTmin * 60
-        DDTtic -= (DDTmin * (60 * 60)) + ((DDTsec * 60))
+        DDTmin -= DDTchas * 60
+        DDTsec -= (DDTchas * (60 * 60)) + ((DDTmin * 60))
 
-        DlitAvarii_Lbl.Text = Format(DDTmin, "00") & ":" & Format(DDTsec, "00") & ":" & Format(DDTtic, "00")
+        DlitAvarii_Lbl.Text = Format(DDTchas, "00") & ":" & Format(DDTmin, "00") & ":" & Format(DDTsec, "00")
     End Sub
 
     Private Sub Красное_табло_Click(sender As Object, e As EventArgs) Handles Красное_табло.Click
@@ -1180,14 +1179,14 @@ Public Class Отчёт
     ''' always switches the view to today and moves to the last visible row.
     ''' </summary>
     Private Sub ОбновлОтчёта_тмр_Tick(sender As Object, e As EventArgs) Handles ОбновлОтчёта_тмр.Tick
-        Dim fileReader As System.IO.FileInfo
+        Dim ФайлОтчёта As System.IO.FileInfo
 
         ' Builds the name as dd.MM.yyyy. Format(year, "00") still prints all four digits.
         If System.IO.File.Exists(Application.StartupPath & "\Отчёты\" & Format(Today.Day, "00") & "." & Format(Today.Month, "00") & "." & Format(Today.Year, "00") & ".txt") = False Then Exit Sub
 
-        fileReader = New System.IO.FileInfo(Application.StartupPath & "\Отчёты\" & Format(Today.Day, "00") & "." & Format(Today.Month, "00") & "." & Format(Today.Year, "00") & ".txt")
+        ФайлОтчёта = New System.IO.FileInfo(Application.StartupPath & "\Отчёты\" & Format(Today.Day, "00") & "." & Format(Today.Month, "00") & "." & Format(Today.Year, "00") & ".txt")
 
-        If fileReader.LastWriteTime.ToString <> ВремяПерез And ВремяПерез <> "" Then
+        If ФайлОтчёта.LastWriteTime.ToString <> ВремяПерез And ВремяПерез <> "" Then
             СкрытьНеконкретные_ЛКн.Text = "•"
             СкрытьДействия_ЛКн.Text = "•"
 
@@ -1202,7 +1201,7 @@ Public Class Отчёт
 
             ToEnd()
         End If
-        ВремяПерез = fileReader.LastWriteTime.ToString
+        ВремяПерез = ФайлОтчёта.LastWriteTime.ToString
     End Sub
 
 End Class

@@ -432,18 +432,18 @@ Public Class Рстанции
 
         Dim Частота As String = ""
 
-        Dim _ПувиБехолда As String = ""
+        Dim ПутьБехолда As String = ""
         If Trim(Настр.Instance_CB.Text) = "" Then
-            _ПувиБехолда = Настр.BeholdPyt_TB.Text + "\Channels\FM\"
+            ПутьБехолда = Настр.BeholdPyt_TB.Text + "\Channels\FM\"
         Else
             ' The "Inst" prefix is stripped from the instance name, so "Inst2" writes to
             ' Instances\2\Channels\FM\.
-            _ПувиБехолда = Настр.BeholdPyt_TB.Text + "\Instances\" + Replace(Настр.Instance_CB.Text, "Inst", "") + "\Channels\FM\"
+            ПутьБехолда = Настр.BeholdPyt_TB.Text + "\Instances\" + Replace(Настр.Instance_CB.Text, "Inst", "") + "\Channels\FM\"
         End If
 
         ' Collapses a doubled separator when BeholdPyt_TB already ends in "\". For example,
         ' "D:\Tuner\" + "\Channels\FM\" gives "D:\Tuner\Channels\FM\".
-        _ПувиБехолда = Replace(_ПувиБехолда, "\\", "\")
+        ПутьБехолда = Replace(ПутьБехолда, "\\", "\")
 
         ' Tablo2's colour serves as the failure flag for the loop below. Any failed row turns it
         ' OrangeRed, and it is tested after the file is closed.
@@ -451,11 +451,11 @@ Public Class Рстанции
         Tablo2.ForeColor = Color.LimeGreen
 
         Try
-            If System.IO.Directory.Exists(_ПувиБехолда) = False Then ' If папки нет
-                System.IO.Directory.CreateDirectory(_ПувиБехолда) ' Если папки нет - создать, а папка ЕСТЬ БЫТЬ!
+            If System.IO.Directory.Exists(ПутьБехолда) = False Then ' If папки нет
+                System.IO.Directory.CreateDirectory(ПутьБехолда) ' Если папки нет - создать, а папка ЕСТЬ БЫТЬ!
             End If
             FileClose(24)
-            FileOpen(24, _ПувиБехолда + Настр.ListName_TB.Text + ".ini", OpenMode.Output)
+            FileOpen(24, ПутьБехолда + Настр.ListName_TB.Text + ".ini", OpenMode.Output)
             PrintLine(24, "[Options]")
             PrintLine(24, "IndexStored=1")
             ' Counts every grid row, including rows skipped below for an empty name or frequency.
@@ -657,16 +657,15 @@ Public Class Рстанции
     '________________________----------------------------------------------------------------------
     Private Sub Fn_V_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fn_V.CheckedChanged
         If Fn_V.Checked = True Then
-            ' The loop variable Fn hides the Fn column field inside the loop. The colour is set
-            ' together with the value.
-            For Fn As Integer = 0 To Табл_Рстанции.Rows.Count - 1
-                Табл_Рстанции.Item("V_рс", Fn).Value = True
-                Табл_Рстанции.Item("V_рс", Fn).Style.BackColor = Color.LimeGreen
+            ' The colour is set together with the value.
+            For S As Integer = 0 To Табл_Рстанции.Rows.Count - 1
+                Табл_Рстанции.Item("V_рс", S).Value = True
+                Табл_Рстанции.Item("V_рс", S).Style.BackColor = Color.LimeGreen
             Next
         Else
-            For Fn As Integer = 0 To Табл_Рстанции.Rows.Count - 1
-                Табл_Рстанции.Item("V_рс", Fn).Value = False
-                Табл_Рстанции.Item("V_рс", Fn).Style.BackColor = Color.FromKnownColor(KnownColor.Info)
+            For S As Integer = 0 To Табл_Рстанции.Rows.Count - 1
+                Табл_Рстанции.Item("V_рс", S).Value = False
+                Табл_Рстанции.Item("V_рс", S).Style.BackColor = Color.FromKnownColor(KnownColor.Info)
             Next
         End If
 
@@ -674,14 +673,14 @@ Public Class Рстанции
 
     Private Sub CMC_V_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMC_V.CheckedChanged
         If CMC_V.Checked = True Then
-            For Fn As Integer = 0 To Табл_Рстанции.Rows.Count - 1
-                Табл_Рстанции.Item("V_SMS", Fn).Value = True
-                Табл_Рстанции.Item("V_SMS", Fn).Style.BackColor = Color.LimeGreen
+            For S As Integer = 0 To Табл_Рстанции.Rows.Count - 1
+                Табл_Рстанции.Item("V_SMS", S).Value = True
+                Табл_Рстанции.Item("V_SMS", S).Style.BackColor = Color.LimeGreen
             Next
         Else
-            For Fn As Integer = 0 To Табл_Рстанции.Rows.Count - 1
-                Табл_Рстанции.Item("V_SMS", Fn).Value = False
-                Табл_Рстанции.Item("V_SMS", Fn).Style.BackColor = Color.FromKnownColor(KnownColor.Info)
+            For S As Integer = 0 To Табл_Рстанции.Rows.Count - 1
+                Табл_Рстанции.Item("V_SMS", S).Value = False
+                Табл_Рстанции.Item("V_SMS", S).Style.BackColor = Color.FromKnownColor(KnownColor.Info)
             Next
         End If
 
@@ -1066,7 +1065,7 @@ Public Class Рстанции
     Private Sub Табл_Рстанции_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Табл_Рстанции.CellValueChanged
         Dim s As String
         Dim s2 As String
-        Dim s_expected As String
+        Dim s1 As String
         ' время вводится четырьмя цифрами, вставляем двоеточие
         If Табл_Рстанции.RowCount <= 0 Then Exit Sub
         Select Case Табл_Рстанции.Columns(e.ColumnIndex).Name
@@ -1076,9 +1075,9 @@ Public Class Рстанции
                 ' this event again; "09:30" is not numeric, so it stops there. Hours and minutes
                 ' are not range-checked: 2599 becomes 25:99.
                 If IsNumeric(s) And s.Length = 4 Then
-                    s_expected = s.Chars(0) + s.Chars(1)
+                    s1 = s.Chars(0) + s.Chars(1)
                     s2 = s.Chars(2) + s.Chars(3)
-                    Табл_Рстанции.Item(e.ColumnIndex, e.RowIndex).Value = (s_expected + ":" + s2) 'тут перезаписываем в таблицу правильное время
+                    Табл_Рстанции.Item(e.ColumnIndex, e.RowIndex).Value = (s1 + ":" + s2) 'тут перезаписываем в таблицу правильное время
 
                 End If
         End Select

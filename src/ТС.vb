@@ -15,8 +15,8 @@ Module ТС
     ''' current user's folder, then queries balance, prices and operators.
     ''' </summary>
     Public Sub ОбновитьСМС()
-        Настр.Табло_СМС_eeee.Text = ""
-        Настр.Табло_СМС_eeee.ForeColor = Color.Gainsboro
+        Настр.Табло_СМС.Text = ""
+        Настр.Табло_СМС.ForeColor = Color.Gainsboro
         Настр.Баланс_Л.Text = "--"
         Настр.Баланс_Л.ForeColor = Color.Gainsboro
         Настр.СброситьЦветаСМС()
@@ -75,15 +75,15 @@ Module ТС
                         ОтправитьСМС("Ваш баланс на СМС-сервисе " & Настр.Баланс_Л.Text & " руб.")
                     End If
                 ElseIf Double.Parse(Настр.Баланс_Л.Text) <= 0 Then
-                    Настр.Табло_СМС_eeee.Text = "Необходимо пополнить баланс"
-                    Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed
+                    Настр.Табло_СМС.Text = "Необходимо пополнить баланс"
+                    Настр.Табло_СМС.ForeColor = Color.OrangeRed
                     Настр.Баланс_Л.ForeColor = Color.OrangeRed
                 Else
                     Настр.Баланс_Л.ForeColor = Color.LimeGreen
                 End If
             Else
-                Настр.Табло_СМС_eeee.Text = Bal.message
-                Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed
+                Настр.Табло_СМС.Text = Bal.message
+                Настр.Табло_СМС.ForeColor = Color.OrangeRed
             End If
 
         Catch ex As Exception
@@ -92,8 +92,8 @@ Module ТС
             ФормА.Tablo1.BringToFront()
             ФормА.Tablo1.Enabled = True
             ФормА.Tablo1.Visible = True
-            Настр.Табло_СМС_eeee.Text = Bal.message
-            Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed
+            Настр.Табло_СМС.Text = Bal.message
+            Настр.Табло_СМС.ForeColor = Color.OrangeRed
             Dim ВремяПросмотра As String
             ВремяПросмотра = Format(Now.Hour, "00") + ":" + Format(Now.Minute, "00") + ":" + Format(Now.Second, "00")
             ЗаписьВотчёт.ЗаписатьВотчёт(ВремяПросмотра + "            Ошибка проверки баланса: " + Bal.message)
@@ -128,8 +128,8 @@ Module ТС
                         Настр.Tabl_СМС.Item("Стоимость", I).Value = PriceSMS.price
                         Настр.Tabl_СМС.Item("Стоимость", I).Style.ForeColor = Color.Green
                     Else
-                        Настр.Табло_СМС_eeee.Text = "Проверить стоимость отправки СМС НЕ УДАЛОСЬ"
-                        Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed
+                        Настр.Табло_СМС.Text = "Проверить стоимость отправки СМС НЕ УДАЛОСЬ"
+                        Настр.Табло_СМС.ForeColor = Color.OrangeRed
                         Настр.Tabl_СМС.Item("Стоимость", I).Value = "??"
                         Настр.Tabl_СМС.Item("Стоимость", I).Style.ForeColor = Color.OrangeRed
                     End If
@@ -140,8 +140,8 @@ Module ТС
                     ФормА.Tablo1.BringToFront()
                     ФормА.Tablo1.Enabled = True
                     ФормА.Tablo1.Visible = True
-                    Настр.Табло_СМС_eeee.Text = "Ошибка определения стоимости отправки СМС" & vbNewLine & PriceSMS.message
-                    Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed
+                    Настр.Табло_СМС.Text = "Ошибка определения стоимости отправки СМС" & vbNewLine & PriceSMS.message
+                    Настр.Табло_СМС.ForeColor = Color.OrangeRed
                     Dim ВремяПросмотра As String
                     ВремяПросмотра = Format(Now.Hour, "00") + ":" + Format(Now.Minute, "00") + ":" + Format(Now.Second, "00")
                     ЗаписьВотчёт.ЗаписатьВотчёт(ВремяПросмотра + "            Ошибка определения стоимости отправки СМС: " + PriceSMS.message)
@@ -174,15 +174,15 @@ Module ТС
                     If Info.status = "success" Then
                         ' If the gateway returns several entries, each one overwrites the same
                         ' cells, so the last entry is what stays visible.
-                        For Each Хариус As PhoneInfo In Info.info
-                            Настр.Tabl_СМС.Item("ОператорСС", I).Value = Хариус.name
+                        For Each ИнфоНомера As PhoneInfo In Info.info
+                            Настр.Tabl_СМС.Item("ОператорСС", I).Value = ИнфоНомера.name
                             Настр.Tabl_СМС.Item("ОператорСС", I).Style.ForeColor = Color.Green
-                            Настр.Tabl_СМС.Item("Регион", I).Value = Хариус.region
+                            Настр.Tabl_СМС.Item("Регион", I).Value = ИнфоНомера.region
                             Настр.Tabl_СМС.Item("Регион", I).Style.ForeColor = Color.Green
                         Next
                     Else
-                        Настр.Табло_СМС_eeee.Text = Info.message
-                        Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed
+                        Настр.Табло_СМС.Text = Info.message
+                        Настр.Табло_СМС.ForeColor = Color.OrangeRed
 
                         Настр.Tabl_СМС.Item("ОператорСС", I).Value = "НЕ ОПРЕДЕЛЁН"
                         Настр.Tabl_СМС.Item("ОператорСС", I).Style.ForeColor = Color.OrangeRed
@@ -195,8 +195,8 @@ Module ТС
                     ФормА.Tablo1.BringToFront()
                     ФормА.Tablo1.Enabled = True
                     ФормА.Tablo1.Visible = True
-                    Настр.Табло_СМС_eeee.Text = "Ошибка определения оператора СС" & vbNewLine & Info.message
-                    Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed
+                    Настр.Табло_СМС.Text = "Ошибка определения оператора СС" & vbNewLine & Info.message
+                    Настр.Табло_СМС.ForeColor = Color.OrangeRed
                     Dim ВремяПросмотра As String
                     ВремяПросмотра = Format(Now.Hour, "00") + ":" + Format(Now.Minute, "00") + ":" + Format(Now.Second, "00")
                     ЗаписьВотчёт.ЗаписатьВотчёт(ВремяПросмотра + "            Ошибка определения оператора СС: " + Info.message)
@@ -224,10 +224,10 @@ Module ТС
         Dim ФИО As String = ""
         ' Byte.Parse runs before any Try, so a threshold field that is empty, non-numeric or
         ' outside 0–255 throws out of this method before a single message is sent.
-        Dim south As Byte = Byte.Parse(Настр.смс1зв_нисп.Text)
-        Dim north As Byte = Byte.Parse(Настр.смс2зв_нисп.Text)
-        Dim south2 As Byte = Byte.Parse(Настр.смс1Fn_нисп.Text)
-        Dim north2 As Byte = Byte.Parse(Настр.смс2Fn_нисп.Text)
+        Dim smsZv_k1 As Byte = Byte.Parse(Настр.смс1зв_нисп.Text)
+        Dim smsZv_k2 As Byte = Byte.Parse(Настр.смс2зв_нисп.Text)
+        Dim smsFn_k1 As Byte = Byte.Parse(Настр.смс1Fn_нисп.Text)
+        Dim smsFn_k2 As Byte = Byte.Parse(Настр.смс2Fn_нисп.Text)
         ' The time stamp has minute precision and is taken once, so every row in one call shares
         ' it.
         TimeStamp = Format(Now.Hour, "00") + ":" + Format(Now.Minute, "00")
@@ -236,7 +236,7 @@ Module ТС
         Nphone = ""
         Dim ТекстДляВладельца As String
         Dim RespSend As MainSms.ResponseSend
-        Dim responsemodem1 As MainSms.ResponseSend
+        Dim RespSendРстанции As MainSms.ResponseSend
         Настр.СброситьЦветаСМС()
 
         ' In manual mode the caller's text is ignored and the text box contents are sent instead.
@@ -293,8 +293,8 @@ Module ТС
                     ' A non-numeric number, a number shorter than 4 characters, or an empty
                     ' message skips only this row and logs the reason. The loop goes on.
                     If Not IsNumeric(Nphone) Then
-                        Настр.Табло_СМС_eeee.Text = "Номер телефона не является числом"
-                        Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed
+                        Настр.Табло_СМС.Text = "Номер телефона не является числом"
+                        Настр.Табло_СМС.ForeColor = Color.OrangeRed
                         ЗаписьВотчёт.ЗаписатьВотчёт(ТекстСообщ & " " & ФИО & " СМС НЕ отправлено, т.к. номер телефона не является числом.")
                         Continue For
                     End If
@@ -305,8 +305,8 @@ Module ТС
                         Continue For
                     End If
                     If ТекстСообщ = "" Then
-                        Настр.Табло_СМС_eeee.Text = "Сообщение пустое"
-                        Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed
+                        Настр.Табло_СМС.Text = "Сообщение пустое"
+                        Настр.Табло_СМС.ForeColor = Color.OrangeRed
                         ЗаписьВотчёт.ЗаписатьВотчёт(ТекстСообщ & " " & ФИО & " СМС НЕ отправлено, т.к. сообщение пустое.")
                         Continue For
                     End If
@@ -350,8 +350,8 @@ Module ТС
                             ФормА.Tablo1.BringToFront()
                             ФормА.Tablo1.Enabled = True
                             ФормА.Tablo1.Visible = True
-                            Настр.Табло_СМС_eeee.Text = "Ошибка отправки СМС" & vbNewLine & RespSend.message
-                            Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed
+                            Настр.Табло_СМС.Text = "Ошибка отправки СМС" & vbNewLine & RespSend.message
+                            Настр.Табло_СМС.ForeColor = Color.OrangeRed
                             ТекстСообщ = Replace(ТекстСообщ, "            ", " ")
                             ЗаписьВотчёт.ЗаписатьВотчёт(TimeStamp + "            " + ТекстСообщ + " " +
                                                         Настр.Tabl_СМС.Item("Получатель", I).Value + " владельцу программы СМС отправить НЕ УДАЛОСЬ: " + RespSend.message)
@@ -368,8 +368,8 @@ Module ТС
                 ФормА.Tablo1.BringToFront()
                 ФормА.Tablo1.Enabled = True
                 ФормА.Tablo1.Visible = True
-                Настр.Табло_СМС_eeee.Text = "Ошибка отправки СМС владельцу программы" & vbNewLine & ТекстДляВладельца
-                Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed
+                Настр.Табло_СМС.Text = "Ошибка отправки СМС владельцу программы" & vbNewLine & ТекстДляВладельца
+                Настр.Табло_СМС.ForeColor = Color.OrangeRed
                 ТекстСообщ = Replace(ТекстСообщ, "            ", " ")
                 ЗаписьВотчёт.ЗаписатьВотчёт(TimeStamp + "            " + ТекстСообщ + " " + Настр.Tabl_СМС.Item("Получатель", I).Value + " Ошибка отправки СМС владельцу программы")
             End Try
@@ -390,9 +390,9 @@ Module ТС
                     ' With thresholds 3 and 10, alerts go out on the 3rd and 10th loss and not for
                     ' counts 4 to 9 or above 10.
                     If Рстанции.Табл_Рстанции.Item("V_SMS", I).Value = True And
-                        (Рстанции.Табл_Рстанции.Item("LL", I).Value = south Or Рстанции.Табл_Рстанции.Item("LL", I).Value = north Or
-                         Рстанции.Табл_Рстанции.Item("RR", I).Value = south Or Рстанции.Табл_Рстанции.Item("RR", I).Value = north Or
-                         Рстанции.Табл_Рстанции.Item("Fn", I).Value = south2 Or Рстанции.Табл_Рстанции.Item("Fn", I).Value = north2) Then
+                        (Рстанции.Табл_Рстанции.Item("LL", I).Value = smsZv_k1 Or Рстанции.Табл_Рстанции.Item("LL", I).Value = smsZv_k2 Or
+                         Рстанции.Табл_Рстанции.Item("RR", I).Value = smsZv_k1 Or Рстанции.Табл_Рстанции.Item("RR", I).Value = smsZv_k2 Or
+                         Рстанции.Табл_Рстанции.Item("Fn", I).Value = smsFn_k1 Or Рстанции.Табл_Рстанции.Item("Fn", I).Value = smsFn_k2) Then
                         If Рстанции.Табл_Рстанции.Item("Nтелефона", I).Value.ToString.Contains("=") Or
                         Trim(Рстанции.Табл_Рстанции.Item("Nтелефона", I).Value.ToString = "") Then Continue For
                         ФИО = Trim(Рстанции.Табл_Рстанции.Item("Получатель", I).Value)
@@ -408,8 +408,8 @@ Module ТС
                         Nphone = Replace(Nphone, "_", "")
                         Nphone = Replace(Nphone, " ", "")
                         If Not IsNumeric(Nphone) Then
-                            Настр.Табло_СМС_eeee.Text = "Номер телефона не является числом"
-                            Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed
+                            Настр.Табло_СМС.Text = "Номер телефона не является числом"
+                            Настр.Табло_СМС.ForeColor = Color.OrangeRed
                             ЗаписьВотчёт.ЗаписатьВотчёт(ТекстСообщ & " " & ФИО & " СМС НЕ отправлено, т.к. номер телефона не является числом.")
                             Continue For
                         End If
@@ -420,8 +420,8 @@ Module ТС
                             Continue For
                         End If
                         If ТекстСообщ = "" Then
-                            Настр.Табло_СМС_eeee.Text = "Сообщение пустое"
-                            Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed
+                            Настр.Табло_СМС.Text = "Сообщение пустое"
+                            Настр.Табло_СМС.ForeColor = Color.OrangeRed
                             ЗаписьВотчёт.ЗаписатьВотчёт(ТекстСообщ & " " & ФИО & " СМС НЕ отправлено, т.к. сообщение пустое.")
                             Continue For
                         End If
@@ -429,14 +429,14 @@ Module ТС
                         ' The station text is rebuilt from the counters. When both L and R match,
                         ' the R text replaces the L text, and a matching Fn count is appended,
                         ' e.g. "14:05 <Рстанция>: нет звука R 3 раз; нет Fn 3 раз".
-                        If Рстанции.Табл_Рстанции.Item("LL", I).Value.ToString = south Or Рстанции.Табл_Рстанции.Item("LL", I).Value.ToString = north Then
+                        If Рстанции.Табл_Рстанции.Item("LL", I).Value.ToString = smsZv_k1 Or Рстанции.Табл_Рстанции.Item("LL", I).Value.ToString = smsZv_k2 Then
                             ТекстСообщ = TimeStamp & " " & Рстанции.Табл_Рстанции.Item("Рстанция", I).Value.ToString & ": нет звука L " & Рстанции.Табл_Рстанции.Item("LL", I).Value.ToString & " раз"
                         End If
-                        If Рстанции.Табл_Рстанции.Item("RR", I).Value.ToString = south Or Рстанции.Табл_Рстанции.Item("RR", I).Value.ToString = north Then
+                        If Рстанции.Табл_Рстанции.Item("RR", I).Value.ToString = smsZv_k1 Or Рстанции.Табл_Рстанции.Item("RR", I).Value.ToString = smsZv_k2 Then
                             ТекстСообщ = TimeStamp & " " & Рстанции.Табл_Рстанции.Item("Рстанция", I).Value.ToString & ": нет звука R " & Рстанции.Табл_Рстанции.Item("RR", I).Value.ToString & " раз"
                         End If
 
-                        If Рстанции.Табл_Рстанции.Item("Fn", I).Value.ToString = south2 Or Рстанции.Табл_Рстанции.Item("Fn", I).Value.ToString = north2 Then
+                        If Рстанции.Табл_Рстанции.Item("Fn", I).Value.ToString = smsFn_k1 Or Рстанции.Табл_Рстанции.Item("Fn", I).Value.ToString = smsFn_k2 Then
                             If ТекстСообщ = "" Then
                                 ТекстСообщ = TimeStamp & " " & Рстанции.Табл_Рстанции.Item("Рстанция", I).Value.ToString & ": нет Fn " & Рстанции.Табл_Рстанции.Item("Fn", I).Value.ToString & " раз"
                             Else
@@ -447,9 +447,9 @@ Module ТС
                         If Настр.Шлюз_тчк.Checked Then
                             ' As above, an exception from this send falls to the row's outer Catch
                             ' and the loop continues.
-                            responsemodem1 = ObjSMS.send(Настр.Проект_ТБ.Text, Рстанции.Табл_Рстанции.Item("Nтелефона", I).Value, ТекстСообщ)
+                            RespSendРстанции = ObjSMS.send(Настр.Проект_ТБ.Text, Рстанции.Табл_Рстанции.Item("Nтелефона", I).Value, ТекстСообщ)
                             Try
-                                If responsemodem1.status = "success" Then
+                                If RespSendРстанции.status = "success" Then
                                     Рстанции.Табл_Рстанции.Item("Nтелефона", I).Style.BackColor = Color.Green
                                     Рстанции.Табл_Рстанции.Item("Получатель", I).Style.BackColor = Color.Green
                                     Рстанции.Табл_Рстанции.Item("Nтелефона", I).Style.ForeColor = Color.Gainsboro
@@ -482,10 +482,10 @@ Module ТС
                                 ФормА.Tablo1.BringToFront()
                                 ФормА.Tablo1.Enabled = True
                                 ФормА.Tablo1.Visible = True
-                                Настр.Табло_СМС_eeee.Text = "Ошибка отправки СМС владельцам р/станций." & vbNewLine & ТекстДляВладельца
-                                Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed
+                                Настр.Табло_СМС.Text = "Ошибка отправки СМС владельцам р/станций." & vbNewLine & ТекстДляВладельца
+                                Настр.Табло_СМС.ForeColor = Color.OrangeRed
                                 ТекстСообщ = Replace(ТекстСообщ, "            ", " ")
-                                ЗаписьВотчёт.ЗаписатьВотчёт(TimeStamp + "            " + ТекстСообщ + " " + Рстанции.Табл_Рстанции.Item("Получатель", I).Value + " Ошибка отправки СМС: " + responsemodem1.message)
+                                ЗаписьВотчёт.ЗаписатьВотчёт(TimeStamp + "            " + ТекстСообщ + " " + Рстанции.Табл_Рстанции.Item("Получатель", I).Value + " Ошибка отправки СМС: " + RespSendРстанции.message)
                             End Try
                             Баланс()
                         Else
@@ -501,8 +501,8 @@ Module ТС
                     ФормА.Tablo1.BringToFront()
                     ФормА.Tablo1.Enabled = True
                     ФормА.Tablo1.Visible = True
-                    Настр.Табло_СМС_eeee.Text = "Ошибка отправки СМС владельцам р/станций." & vbNewLine & ТекстДляВладельца
-                    Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed
+                    Настр.Табло_СМС.Text = "Ошибка отправки СМС владельцам р/станций." & vbNewLine & ТекстДляВладельца
+                    Настр.Табло_СМС.ForeColor = Color.OrangeRed
                     ТекстСообщ = Replace(ТекстСообщ, "            ", " ")
                     ЗаписьВотчёт.ЗаписатьВотчёт(TimeStamp + "            " + ТекстСообщ + " " + Рстанции.Табл_Рстанции.Item("Получатель", I).Value + " Ошибка отправки СМС.")
                 End Try
@@ -516,8 +516,8 @@ Module ТС
     ''' then the text, the same layout other report lines use.
     ''' </summary>
     Private Sub InformDLLnotFound(ByVal Сообщение As String)
-        Настр.Табло_СМС_eeee.Text = Сообщение
-        Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed
+        Настр.Табло_СМС.Text = Сообщение
+        Настр.Табло_СМС.ForeColor = Color.OrangeRed
         ЗаписьВотчёт.ЗаписатьВотчёт(Format(Now.Hour, "00") + ":" + Format(Now.Minute, "00") + ":" + Format(Now.Second, "00") + "            " & Сообщение)
     End Sub
     ''' <summary>
@@ -557,13 +557,13 @@ Module ТС
             Next
             ' The success text replaces the status only when the status was showing the error
             ' colour. In every other case the current status stays.
-            If Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed Then
-                Настр.Табло_СМС_eeee.Text = "Сохранено УСПЕШНО!"
-                Настр.Табло_СМС_eeee.ForeColor = Color.LimeGreen
+            If Настр.Табло_СМС.ForeColor = Color.OrangeRed Then
+                Настр.Табло_СМС.Text = "Сохранено УСПЕШНО!"
+                Настр.Табло_СМС.ForeColor = Color.LimeGreen
             End If
         Catch ex As Exception
-            Настр.Табло_СМС_eeee.Text = "Ошибка сохранения данных по СМС-уведомлениям"
-            Настр.Табло_СМС_eeee.ForeColor = Color.OrangeRed
+            Настр.Табло_СМС.Text = "Ошибка сохранения данных по СМС-уведомлениям"
+            Настр.Табло_СМС.ForeColor = Color.OrangeRed
         End Try
         ' This runs whether or not saving succeeded, so file number 11 is always released.
         FileClose(11)

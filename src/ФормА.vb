@@ -149,7 +149,7 @@ Partial Public Class ФормА
 
     Public CurrRowN As Int16 'текущая строка
 
-    'СВЕРНУТЬ И ВОССТАНОВИТЬ ОКНО ПРОГРАМ${НАЧАЛО}
+    'СВЕРНУТЬ И ВОССТАНОВИТЬ ОКНО ПРОГРАММЫ
     Private Const SW_MINIMIZE As Integer = 6
     ''' <summary>
     ''' SW_RESTORE brings a minimised window back to its previous size and position.

@@ -342,16 +342,16 @@ Partial Public Class ФормА
 
     Private Sub Удалить_польз_кн_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Удалить_польз_кн.Click
 
-        Dim cRADIO As MsgBoxResult
+        Dim Ответ As MsgBoxResult
 
         ' The name is saved before the list is refilled, because resetting the selection changes
         ' User_нисп.Text.
         Dim СтарыйПользователь As String = User_нисп.Text
 
 
-        cRADIO = MsgBox("Удалить пользователя  " & User_нисп.Text & "?", MsgBoxStyle.YesNo)
+        Ответ = MsgBox("Удалить пользователя  " & User_нисп.Text & "?", MsgBoxStyle.YesNo)
 
-        If cRADIO = MsgBoxResult.Yes Then
+        If Ответ = MsgBoxResult.Yes Then
 
 
             If Not Directory.Exists(Application.StartupPath & "\Пользователи\" & User_нисп.Text) Then
@@ -441,7 +441,7 @@ Partial Public Class ФормА
     End Sub
 
 
-    Private Sub Exceptic(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
+    Private Sub ФормА_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
     End Sub
 
     Private Sub WhiteOn()

@@ -44,7 +44,7 @@ Partial Public Class ФормА
                     ' The current time is cut to whole minutes and parsed with today's date. Вкл
                     ' and Откл are parsed the same way, so only hours and minutes are compared.
                     Dim ДатВр1 As DateTime = CDate(Format(Now.Hour, "00") & ":" & Format(Now.Minute, "00")) 'дата и время сейчас
-                    Dim Имя_ПЛР3 As String = Рстанции.Табл_Рстанции.Item("Рстанция", iii).Value.ToString 'каждый успнш перебор == изм-ся это знчн
+                    Dim ИмяРст As String = Рстанции.Табл_Рстанции.Item("Рстанция", iii).Value.ToString 'каждый успнш перебор == изм-ся это знчн
                     Dim ВклНач As DateTime = CDate(Рстанции.Табл_Рстанции.Item("Вкл", iii).Value)
                     ' CDate does not accept "24:00", so an end of midnight becomes 23:59. A
                     ' 06:00–24:00 station counts as on from 06:00 to 23:58 and as off at 23:59.
@@ -57,7 +57,7 @@ Partial Public Class ФормА
                             ' written only when the state actually changes, so repeated timer
                             ' passes do not flood the report.
                             If Рстанции.Табл_Рстанции.Item("Вкл", iii).Style.ForeColor <> Color.FromArgb(48, 48, 48) Then
-                                ЗаписьВотчёт.ЗаписатьВотчёт(Format(Now.Hour, "00") & ":" & Format(Now.Minute, "00") & ":" & Format(Now.Second, "00") & "        " & Имя_ПЛР3 & "    Контр р/ст ВКЛючен по расписанию")
+                                ЗаписьВотчёт.ЗаписатьВотчёт(Format(Now.Hour, "00") & ":" & Format(Now.Minute, "00") & ":" & Format(Now.Second, "00") & "        " & ИмяРст & "    Контр р/ст ВКЛючен по расписанию")
                             End If
                             Рстанции.Табл_Рстанции.Item("Вкл", iii).Style.ForeColor = Color.FromArgb(48, 48, 48)
                             Рстанции.Табл_Рстанции.Item("Откл", iii).Style.ForeColor = Color.FromArgb(48, 48, 48)
@@ -67,11 +67,11 @@ Partial Public Class ФормА
                                 PLRs.Play_wait_ГРОМКО("SOUNDs", "Pic")
                             End If
                         End If
-                        ' When the time equals Откл, the block at 72 also matches. Its color check
-                        ' keeps the log to a single entry.
+                        ' When the time equals Откл, the next block also matches. Their color checks
+                        ' keep the log to a single entry.
                         If (ДатВр1 >= ВклНач) And (ДатВр1 = ОТКЛконечн) = True Then 'ВЫКЛючен - выключ если кн/к
                             If Рстанции.Табл_Рстанции.Item("Вкл", iii).Style.ForeColor <> Color.OrangeRed Then
-                                ЗаписьВотчёт.ЗаписатьВотчёт(Format(Now.Hour, "00") & ":" & Format(Now.Minute, "00") & ":" & Format(Now.Second, "00") & "        " & Имя_ПЛР3 & "    Контр р/ст ВЫКЛюч по расписанию") '<><><><> Запись в протокол !
+                                ЗаписьВотчёт.ЗаписатьВотчёт(Format(Now.Hour, "00") & ":" & Format(Now.Minute, "00") & ":" & Format(Now.Second, "00") & "        " & ИмяРст & "    Контр р/ст ВЫКЛюч по расписанию") '<><><><> Запись в протокол !
                             End If
                             Рстанции.Табл_Рстанции.Item("Вкл", iii).Style.ForeColor = Color.OrangeRed
                             Рстанции.Табл_Рстанции.Item("Откл", iii).Style.ForeColor = Color.OrangeRed
@@ -82,7 +82,7 @@ Partial Public Class ФормА
 
                         If (ДатВр1 >= ОТКЛконечн) Or (ДатВр1 < ВклНач) = True Then 'ВЫКЛючен - вЫключ если кн/к
                             If Рстанции.Табл_Рстанции.Item("Вкл", iii).Style.ForeColor <> Color.OrangeRed Then
-                                ЗаписьВотчёт.ЗаписатьВотчёт(Format(Now.Hour, "00") & ":" & Format(Now.Minute, "00") & ":" & Format(Now.Second, "00") & "        " & Имя_ПЛР3 & "    Контр р/ст ВЫКЛюч по расписанию") '<><><><> Запись в протокол !
+                                ЗаписьВотчёт.ЗаписатьВотчёт(Format(Now.Hour, "00") & ":" & Format(Now.Minute, "00") & ":" & Format(Now.Second, "00") & "        " & ИмяРст & "    Контр р/ст ВЫКЛюч по расписанию") '<><><><> Запись в протокол !
                             End If
                             Рстанции.Табл_Рстанции.Item("Вкл", iii).Style.ForeColor = Color.OrangeRed
                             Рстанции.Табл_Рстанции.Item("Откл", iii).Style.ForeColor = Color.OrangeRed
@@ -99,7 +99,7 @@ Partial Public Class ФормА
                     If ВклНач > ОТКЛконечн Then 'тоесть контролировать рст мы начинаем с такого времени - Откл.
                         If ((ДатВр1 >= ВклНач) Or (ДатВр1 < ОТКЛконечн)) = True Then 'ВКЛючен
                             If Рстанции.Табл_Рстанции.Item("Вкл", iii).Style.ForeColor <> Color.FromArgb(48, 48, 48) Then
-                                ЗаписьВотчёт.ЗаписатьВотчёт(Format(Now.Hour, "00") & ":" & Format(Now.Minute, "00") & ":" & Format(Now.Second, "00") & "        " & Имя_ПЛР3 & "    Контр р/ст ВКЛючен по расписанию")
+                                ЗаписьВотчёт.ЗаписатьВотчёт(Format(Now.Hour, "00") & ":" & Format(Now.Minute, "00") & ":" & Format(Now.Second, "00") & "        " & ИмяРст & "    Контр р/ст ВКЛючен по расписанию")
                             End If
                             Рстанции.Табл_Рстанции.Item("Вкл", iii).Style.ForeColor = Color.FromArgb(48, 48, 48)
                             Рстанции.Табл_Рстанции.Item("Откл", iii).Style.ForeColor = Color.FromArgb(48, 48, 48)
@@ -109,7 +109,7 @@ Partial Public Class ФормА
                         End If
                         If ((ДатВр1 >= ОТКЛконечн) And (ДатВр1 < ВклНач)) = True Then 'ВЫКЛючен - вЫключ если кн/к
                             If Рстанции.Табл_Рстанции.Item("Вкл", iii).Style.ForeColor <> Color.OrangeRed Then
-                                ЗаписьВотчёт.ЗаписатьВотчёт(Format(Now.Hour, "00") & ":" & Format(Now.Minute, "00") & ":" & Format(Now.Second, "00") & "        " & Имя_ПЛР3 & "    Контр р/ст ВЫКЛюч по расписанию") '<><><><> Запись в протокол !
+                                ЗаписьВотчёт.ЗаписатьВотчёт(Format(Now.Hour, "00") & ":" & Format(Now.Minute, "00") & ":" & Format(Now.Second, "00") & "        " & ИмяРст & "    Контр р/ст ВЫКЛюч по расписанию") '<><><><> Запись в протокол !
                             End If
                             Рстанции.Табл_Рстанции.Item("Вкл", iii).Style.ForeColor = Color.OrangeRed
                             Рстанции.Табл_Рстанции.Item("Откл", iii).Style.ForeColor = Color.OrangeRed

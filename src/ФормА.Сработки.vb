@@ -13,11 +13,11 @@ Partial Public Class ФормА
     ''' warning sounds play, Moccasin keeps them silent.
     ''' </summary>
     Private Sub ПриИзмененииКолваСработок(ВремяОтчёта As String, ByVal CurRowNo As Int16, ByVal Рст As String, Сообщ As String)
-        Dim Fn_k1, Fn_k2, smsFn_k1, smsFn_k2 As Byte
+        Dim smsZv_k1, smsZv_k2, smsFn_k1, smsFn_k2 As Byte
         ' Byte.Parse throws on empty, non-numeric or over-255 text, so all four settings must hold
-        ' 0 to 255. Fn_k1 and Fn_k2 are matched against LL and RR; smsFn_k1 and smsFn_k2 are
+        ' 0 to 255. smsZv_k1 and smsZv_k2 are matched against LL and RR; smsFn_k1 and smsFn_k2 are
         ' matched against Fn.
-        Fn_k1 = Byte.Parse(Настр.смс1зв_нисп.Text) : Fn_k2 = Byte.Parse(Настр.смс2зв_нисп.Text) : smsFn_k1 = Byte.Parse(Настр.смс1Fn_нисп.Text) : smsFn_k2 = Byte.Parse(Настр.смс2Fn_нисп.Text)
+        smsZv_k1 = Byte.Parse(Настр.смс1зв_нисп.Text) : smsZv_k2 = Byte.Parse(Настр.смс2зв_нисп.Text) : smsFn_k1 = Byte.Parse(Настр.смс1Fn_нисп.Text) : smsFn_k2 = Byte.Parse(Настр.смс2Fn_нисп.Text)
         ' Empty LL, RR and Fn cells become 0 so the comparisons and Short.Parse calls below see a
         ' number.
         If Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = Nothing Then Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = 0
@@ -85,31 +85,31 @@ Partial Public Class ФормА
                     Exit Sub
                 End If
             Else
-                ' A station joins a list only when a count equals Fn_k1 or Fn_k2 exactly, not on
+                ' A station joins a list only when a count equals smsZv_k1 or smsZv_k2 exactly, not on
                 ' every increase. With 3 and 10, it joins at the 3rd and 10th alarm. When both
                 ' channels match, the station goes in without a channel tag and the per-channel
                 ' colouring is skipped.
-                If Настр.СМСнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = Fn_k1 Or Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = Fn_k2) And (Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = Fn_k1 Or Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = Fn_k2) Then
+                If Настр.СМСнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = smsZv_k1 Or Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = smsZv_k2) And (Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = smsZv_k1 Or Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = smsZv_k2) Then
                     СМСзам &= Рст : СМСзамN += 1
                 Else
                     If Short.Parse(Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value) >= КсрабЗВ Then
                         Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Style.ForeColor = Color.OrangeRed : Tablo1.ForeColor = Color.OrangeRed : Tablo1.Text = Split(TimeString, ":")(0) & ":" & Split(TimeString, ":")(1) & "  " & Рст & vbNewLine & Сообщ : Tablo1.Enabled = True : Tablo1.Visible = True : Tablo1.BringToFront()
                         If Настр.Vsplivat_V.Checked = True Then ShowWindow(Me.Handle, SW_RESTORE) : Me.Show() : Me.BringToFront() : NotifyIconn.Visible = False
                         ' These compare as strings against the text of the Byte settings.
-                        If Настр.СМСнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = Fn_k1.ToString Or Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = Fn_k2.ToString) Then СМСзам &= Рст & "(L" & Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value.ToString & ")" : СМСзамN += 1
-                        If Настр.СМСнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = Fn_k1.ToString Or Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = Fn_k2.ToString) Then СМСзам &= Рст & "(R" & Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value.ToString & ")" : СМСзамN += 1
+                        If Настр.СМСнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = smsZv_k1.ToString Or Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = smsZv_k2.ToString) Then СМСзам &= Рст & "(L" & Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value.ToString & ")" : СМСзамN += 1
+                        If Настр.СМСнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = smsZv_k1.ToString Or Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = smsZv_k2.ToString) Then СМСзам &= Рст & "(R" & Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value.ToString & ")" : СМСзамN += 1
                         'ЕМ
-                        If Настр.ЕМнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = Fn_k1.ToString Or Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = Fn_k2.ToString) Then EMзам &= Рст & "(L" & Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value.ToString & ")" : EMзамN += 1
-                        If Настр.ЕМнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = Fn_k1.ToString Or Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = Fn_k2.ToString) Then EMзам &= Рст & "(R" & Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value.ToString & ")" : EMзамN += 1
+                        If Настр.ЕМнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = smsZv_k1.ToString Or Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = smsZv_k2.ToString) Then EMзам &= Рст & "(L" & Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value.ToString & ")" : EMзамN += 1
+                        If Настр.ЕМнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = smsZv_k1.ToString Or Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = smsZv_k2.ToString) Then EMзам &= Рст & "(R" & Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value.ToString & ")" : EMзамN += 1
                     End If
                     If Short.Parse(Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value) >= КсрабЗВ Then
                         Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Style.ForeColor = Color.OrangeRed : Tablo1.ForeColor = Color.OrangeRed : Tablo1.Text = Split(TimeString, ":")(0) & ":" & Split(TimeString, ":")(1) & "  " & Рст & vbNewLine & Сообщ : Tablo1.Enabled = True : Tablo1.Visible = True : Tablo1.BringToFront()
                         If Настр.Vsplivat_V.Checked = True Then ShowWindow(Me.Handle, SW_RESTORE) : Me.Show() : Me.BringToFront() : NotifyIconn.Visible = False
-                        If Настр.СМСнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = Fn_k1.ToString Or Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = Fn_k2.ToString) Then СМСзам &= Рст & "(L" & Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value.ToString & ")" : СМСзамN += 1
-                        If Настр.СМСнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = Fn_k1.ToString Or Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = Fn_k2.ToString) Then СМСзам &= Рст & "(R" & Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value.ToString & ")" : СМСзамN += 1
+                        If Настр.СМСнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = smsZv_k1.ToString Or Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = smsZv_k2.ToString) Then СМСзам &= Рст & "(L" & Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value.ToString & ")" : СМСзамN += 1
+                        If Настр.СМСнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = smsZv_k1.ToString Or Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = smsZv_k2.ToString) Then СМСзам &= Рст & "(R" & Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value.ToString & ")" : СМСзамN += 1
                         'ЕМ
-                        If Настр.ЕМнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = Fn_k1.ToString Or Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = Fn_k2.ToString) Then EMзам &= Рст & "(L" & Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value.ToString & ")" : EMзамN += 1
-                        If Настр.ЕМнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = Fn_k1.ToString Or Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = Fn_k2.ToString) Then EMзам &= Рст & "(R" & Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value.ToString & ")" : EMзамN += 1
+                        If Настр.ЕМнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = smsZv_k1.ToString Or Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value = smsZv_k2.ToString) Then EMзам &= Рст & "(L" & Рстанции.Табл_Рстанции.Item("LL", CurRowNo).Value.ToString & ")" : EMзамN += 1
+                        If Настр.ЕМнетЗВ_V.Checked = True And (Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = smsZv_k1.ToString Or Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value = smsZv_k2.ToString) Then EMзам &= Рст & "(R" & Рстанции.Табл_Рстанции.Item("RR", CurRowNo).Value.ToString & ")" : EMзамN += 1
                     End If
 
                 End If

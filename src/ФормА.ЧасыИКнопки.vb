@@ -284,7 +284,7 @@ Partial Public Class ФормА
     End Sub
     Private Sub Автопрослушка_р_станций()
         ' Convert.ToInt16 throws on non-numeric setting text.
-        Dim ЦIклovprослуш As Int16 = Convert.ToInt16(Настр.Циклов_автопрослушки_нисп.Text)
+        Dim ЦикловПрослуш As Int16 = Convert.ToInt16(Настр.Циклов_автопрослушки_нисп.Text)
         Dim ДлительнАвтопр1ст As Int16 = Convert.ToInt16(Настр.Длитть_автопросл_1станции_нисп.Text)
         ' Integer division: a 25 s setting gives 12. A setting below 2 gives 0, and the Interval
         ' setter then throws.
