@@ -57,7 +57,7 @@ Module ЗаписьВотчёт
 
         FileClose(IFN)
 
-        If Настр.АвтоОбновлТаблОтчёта_V.Checked = True And ZenraVo.Отчёт.Visible = True Then 'используется в: ЗаписатьВотчёт
+        If Настр.АвтоОбновлТаблОтчёта_V.Checked = True And ZenraVo.Отчёт.Visible = True Then
             ZenraVo.Отчёт.ОбновлОтчёта_тмр.Start()
         End If
 
