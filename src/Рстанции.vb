@@ -230,7 +230,7 @@ Public Class Рстанции
         FromFormINI()
         '*************************************************************
         Try
-            Табл_Рстанции.CurrentCell = Табл_Рстанции("Событие", Табл_Рстанции.RowCount - 1) ' ПОСЛЕДНЯЯ строка
+            Табл_Рстанции.CurrentCell = Табл_Рстанции("Рстанция", Табл_Рстанции.RowCount - 1) ' ПОСЛЕДНЯЯ строка
         Catch : End Try
         Табл_Рстанции.ClearSelection()
 
@@ -570,14 +570,14 @@ Public Class Рстанции
         Dim S As Integer
         Dim НачСтрока As Integer
         For S = 0 To Табл_Рстанции.RowCount - 1
-            If Табл_Рстанции.Item("Событие", S).Visible = True Then
+            If Табл_Рстанции.Item("Рстанция", S).Visible = True Then
                 НачСтрока = S
                 Exit For
             End If
         Next
 
         Try
-            Табл_Рстанции.CurrentCell = Табл_Рстанции("Событие", НачСтрока) ' Идём В НАЧАЛО таблицы
+            Табл_Рстанции.CurrentCell = Табл_Рстанции("Рстанция", НачСтрока) ' Идём В НАЧАЛО таблицы
         Catch : End Try
         Табл_Рстанции.ClearSelection()
         Focus_Out()
@@ -590,14 +590,14 @@ Public Class Рстанции
         Dim S As Integer
         Dim НачСтрока As Integer
         For S = Табл_Рстанции.RowCount - 1 To 0 Step -1
-            If Табл_Рстанции.Item("Событие", S).Visible = True Then
+            If Табл_Рстанции.Item("Рстанция", S).Visible = True Then
                 НачСтрока = S
                 Exit For
             End If
         Next
 
         Try
-            Табл_Рстанции.CurrentCell = Табл_Рстанции("Событие", НачСтрока) ' Идём В КОНЕЦ таблицы
+            Табл_Рстанции.CurrentCell = Табл_Рстанции("Рстанция", НачСтрока) ' Идём В КОНЕЦ таблицы
         Catch : End Try
         Табл_Рстанции.ClearSelection()
 

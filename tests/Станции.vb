@@ -74,6 +74,15 @@ Public Class Станции
     End Sub
 
     <Test>
+    Public Sub HomeИEndВедутКПервойИПоследнейСтанции()
+        Т.CurrentCell = Т.Item("Рстанция", 1)
+        Среда.Нажать(Ст, "End_кн_клк")
+        Assert.That(Т.CurrentCell.RowIndex, [Is].EqualTo(Т.RowCount - 1))
+        Среда.Нажать(Ст, "Home_кн_клк")
+        Assert.That(Т.CurrentCell.RowIndex, [Is].EqualTo(0))
+    End Sub
+
+    <Test>
     Public Sub ФлагиСтанцийПереключаютсяИСохраняются()
         Щёлкнуть("V_рс", 0)
         Щёлкнуть("Звук", 1)                                   ' зелёный -> выкл
